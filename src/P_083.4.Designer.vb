@@ -1,0 +1,4 @@
+Partial Class P_083
+    Inherits System.Windows.Forms.Form
+
+End Class
