@@ -407,6 +407,13 @@ Partial Public Class P_083
         Form_Closed(Me.Name)
     End Sub
 
+    ''' <summary>
+    ''' Called with the closed screen's Name once it has closed itself; MJ_IF has already moved on, so
+    ''' nothing is left to do here.
+    ''' </summary>
+    Private Sub Form_Closed(ByVal name As String)
+    End Sub
+
 
     ''' <summary>
     ''' Passes straight through to the base form's TopMost, with no extra state kept here.

@@ -174,8 +174,8 @@ Public Class s_007_UpLoad
 
         Dim small_str As String
 
-        Dim OrderListData As New Text.StringBuilder
-        OrderList = New Text.StringBuilder
+        Dim OrderListData As New System.Text.StringBuilder
+        OrderList = New System.Text.StringBuilder
 
 
         Tax_Str = ""
@@ -508,7 +508,7 @@ Public Class s_007_UpLoad
             ' becomes 0 on OK, 2 when all requests failed, 3 on DBNG and 4 on NG, judged from the
             ' last reply.
             For t As Integer = 0 To 2
-                If WebReadUTF8("http://order.example/onlin/user/user_start.php?mode=gazoupin", ht, strH) = False Then
+                If Web_conect("http://order.example/onlin/user/user_start.php?mode=gazoupin", ht, strH) = False Then
                     Thread.Sleep(1000 * (t + 1))
                     If t = 2 Then
                         prm_Data_soshin = 2

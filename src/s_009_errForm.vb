@@ -12,7 +12,7 @@ Public Class s_009_errForm
         Dim Html As String = ""
         ' If the server already reports OK, the order is treated as registered. prm_Data_soshin is
         ' reset to 0 and the Thanks screen replaces this one before anything is shown.
-        If MJ_Net.WebReadUTF8(MJ_pram.Err_ht, MJ_pram.Err_ht, Html) Then
+        If Web_conect("http://order-service.example/onlin/user/user_start.php?mode=gazoupin", MJ_pram.Err_ht, Html) Then
             Dim Modorichi As String = Html.Replace(vbCr, "").Replace(vbLf, "")
             If Modorichi = "OK" Then
 
@@ -220,7 +220,7 @@ Public Class s_009_errForm
 
         Dim out As String = ""
         ' Only a body that is exactly "OK" after removing CR and LF counts as success.
-        Dim webck As Boolean = MJ_Net.WebReadUTF8("http://order-service.example/onlin/user/user_start.php?mode=gazoupin", MJ_pram.Err_ht, out)
+        Dim webck As Boolean = Web_conect("http://order-service.example/onlin/user/user_start.php?mode=gazoupin", MJ_pram.Err_ht, out)
 
         If webck = True Then
             Dim Modorichi As String = out.Replace(vbCr, "").Replace(vbLf, "")

@@ -1,0 +1,3 @@
+Public Class Form_FileLoad
+
+End Class
