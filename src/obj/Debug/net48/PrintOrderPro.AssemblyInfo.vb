@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("PrintOrderPro"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+cd42d9b502f66d4d03052aa355d41c2e453e6f72"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+92884c46cc20e7f8a847292014f63a2534eb7d66"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("PrintOrderPro"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("PrintOrderPro"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0"),  _
