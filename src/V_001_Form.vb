@@ -238,7 +238,7 @@ Public Class V_001_Form
         End If
         If Sel_Img_variety(selNo).TY = 1 Then
             h = PctBox_H
-            w = PctBox_H / img_Hiritsu
+            w = PctBox_H * img_Hiritsu
             x = PctBox_LFT + (PctBox_W - w) \ 2
             y = PctBox_TOP
         End If

@@ -35,7 +35,7 @@ Public Class multi_001
             ' through the no-list branch below.
             Try
                 ' 読込むXMLファイル設定（ファイルフルパス名指定）
-                dom.Load(MJ_pram.setting_fld_root & "\size.dat")
+                dom.Load(MJ_pram.setting_fld_root & "size.dat")
             Catch ex As Exception
             End Try
 
