@@ -209,7 +209,7 @@ Public Class V_001_Form
         End If
         me_Group_box(No).Text = Sel_Img_variety(selNo).Fil_Name
         FillName = Sel_Img_variety(selNo).Exif_Thumb
-        img = System.Drawing.Bitmap.FromFile(FillName)
+        img = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(FillName))
         '比率
         img_Hiritsu = img.Width / img.Height
         '縦横判断
@@ -377,6 +377,48 @@ Public Class V_001_Form
         Chice_VaraSelNo = (CInt(Label13.Text) - 1) * _frm
         Chice_NowPage = Label13.Text
         Call OnDisplay()
+    End Sub
+    ''' <summary>
+    ''' Postcard mode, from p_051's 次へ: makes one Mode.Post entry in Sel_Img_variety for each
+    ''' JPEG in Dragfilelist (files, and folders with their subfolders) at the first chosen size,
+    ''' after any entries already there, then shows this form.
+    ''' </summary>
+    Friend Sub Post_IN()
+        Dim pList As New ArrayList
+        For Each path As String In Dragfilelist
+            If IO.File.Exists(path) Then
+                If Jpg_filter(path) = True Then pList.Add(path)
+            ElseIf IO.Directory.Exists(path) Then
+                For Each foundFile As String In My.Computer.FileSystem.GetFiles(path, FileIO.SearchOption.SearchAllSubDirectories, "*")
+                    If Jpg_filter(foundFile) = True Then pList.Add(foundFile)
+                Next
+            End If
+        Next
+        Dim jsp_siz As Integer = 0
+        If Sel_Img_variety Is Nothing Then
+            ReDim Sel_Img_variety(pList.Count - 1)
+        Else
+            jsp_siz = Sel_Img_variety.Length
+            ReDim Preserve Sel_Img_variety(jsp_siz + pList.Count - 1)
+        End If
+        For i As Integer = 0 To pList.Count - 1
+            With Sel_Img_variety(jsp_siz + i)
+                'サムネイルはマルチと同じ作り
+                .Exif_Thumb = My.Settings.soft_fld & "\post" & Format(jsp_siz + i + 1, "00000") & ".jpg"
+                Using img As Image = Image.FromFile(pList(i))
+                    QR = 80
+                    MJ_Thumb.TH_hozon(MJ_Thumb.TH_FncCenterthumb(img, 305, 223), .Exif_Thumb)
+                End Using
+                .Fil_Path = pList(i)
+                .Fil_Name = IO.Path.GetFileName(pList(i))
+                .Order_cnt = 1
+                .Order_tanka = size_list(auto_size(0).size_listINDEX).Price
+                .size_name = auto_size(0).size_Name
+                .etc = "ポストカード"
+                .Mode = MJ_pram.Mode.Post
+            End With
+        Next
+        Me.Show()
     End Sub
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         '確認ボタン
