@@ -725,8 +725,9 @@ Public Class Moji_090
             End If
         Next
 
-        ' Closes directly in school mode; the order forms are opened only in the normal flow.
-        If MJ_pram.prm_school_On_Off = True Then
+        ' Closes directly in school mode and as V_001_Form's sheet viewer (mode 0); the order forms
+        ' are opened only in the normal flow.
+        If MJ_pram.prm_school_On_Off = True OrElse MJ_pram.prm_mode = 0 Then
             Close()
             Exit Sub
         End If

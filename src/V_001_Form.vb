@@ -291,9 +291,11 @@ Public Class V_001_Form
         cnt = Sel_Img_variety(Chice_VaraSelNo).Order_cnt
         For i As Integer = Chice_VaraSelNo To Sel_Img_variety.Length - 1
             Sel_Img_variety(i).Order_cnt = cnt
-            If vc_No < Ord_frm Then
+            ' 画面上の駒も表示を合わせる
+            If vc_No < _frm Then
                 me_numKey_Order(vc_No).Value = cnt
             End If
+            vc_No = vc_No + 1
         Next i
     End Sub
     Private Sub order_kino(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
