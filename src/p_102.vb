@@ -29,10 +29,10 @@ Public Class p_102
                 myOrnerFrm.TextBox8.Text = CStr(.Rows(myRowIndex).Cells(2).Value)
                 myOrnerFrm.TextBox9.Text = CStr(.Rows(myRowIndex).Cells(3).Value)
                 Dim myYubin As String = CStr(.Rows(myRowIndex).Cells(4).Value)
-                ' The postal code must be at least 4 characters, with a separator at index 3. For
-                ' example, "123-4567" gives "123" and "4567".
+                ' Stored postal codes are 7 digits with no separator. For example, "1234567" gives
+                ' "123" and "4567".
                 myOrnerFrm.TextBox1.Text = myYubin.Substring(0, 3)
-                myOrnerFrm.TextBox2.Text = myYubin.Substring(4)
+                myOrnerFrm.TextBox2.Text = myYubin.Substring(3)
                 myOrnerFrm.ComboBox4.SelectedItem = .Rows(myRowIndex).Cells(5).Value
                 myOrnerFrm.TextBox4.Text = CStr(.Rows(myRowIndex).Cells(6).Value)
                 myOrnerFrm.TextBox5.Text = CStr(.Rows(myRowIndex).Cells(7).Value)
