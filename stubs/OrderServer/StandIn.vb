@@ -5,7 +5,7 @@ Imports System.Net
 Imports System.Text
 Imports System.Collections.Specialized
 
-Public Class StandIn
+Partial Public Class StandIn
     Private ReadOnly listener As New HttpListener
     ''' <summary>The stand-in's data files: 17_*.dat and shop.txt.</summary>
     Public ReadOnly DataDir As String
@@ -72,7 +72,10 @@ Public Class StandIn
                 Select Case mode
                     Case "top" : Return Top()
                     Case "file" : Return Files(form)
+                    Case "logon=1" : Return Logon(form)
                 End Select
+            Case host = "postcode.example" AndAlso path = "/postno/postno/postinfo.php"
+                Return Postcode(form)
         End Select
         Return Nothing
     End Function
