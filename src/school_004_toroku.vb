@@ -11,7 +11,7 @@ Public Class school_004_toroku
     Const TH_H As Integer = 69
 
     Dim Root_FLD, Root_Fil, Th_ImgFld, Main_ImgFld As String
-    Dim Doc As System.Xml.XmlDocument
+    Friend Doc As System.Xml.XmlDocument
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim Dir_Lst As String()
@@ -151,7 +151,7 @@ Public Class school_004_toroku
             Try
                 img = Image.FromStream(fStream)
                 Try
-                    ImageList1.Images.Add(img)
+                    ImageList1.Images.Add(New Bitmap(img))
 
                     ' The image index i matches the ImageList position because both are added in
                     ' the same pass. The item text is the unpadded number, which Button4_Click
@@ -274,8 +274,8 @@ Public Class school_004_toroku
         Dim idx As Integer = ListView1.SelectedItems.Item(0).Index
         Dim data As String = ListView1.Items(idx).Text
 
-        ' The item text is unpadded, so it is padded back to the stored five-digit name.
-        prm_IMG_Path = Main_ImgFld & "/" & Format$(CInt(data), "00000")
+        ' The item text is unpadded, so it is padded back to the stored five-digit .jpg name.
+        prm_IMG_Path = Main_ImgFld & "/" & Format$(CInt(data), "00000") & ".jpg"
         prm_mode = 3
         Moji_090.ShowDialog()
 
