@@ -1219,11 +1219,11 @@ Public Class Moji_090
         Dim Hrtu As Double
 
         ' In school mode the master overwrites the source path, and the thumbnail goes to the same
-        ' path with /M_IMG replaced by /T_IMG.
+        ' path with /M_IMG replaced by /T_IMG and without .jpg, as school_004_toroku reads it.
         If MJ_pram.prm_school_On_Off Then
             MsterThumbFile = MJ_pram.prm_IMG_Path
             SlaveThumbFile = MJ_pram.prm_IMG_Path
-            SlaveThumbFile = SlaveThumbFile.Replace("/M_IMG", "/T_IMG")
+            SlaveThumbFile = System.IO.Path.ChangeExtension(SlaveThumbFile.Replace("/M_IMG", "/T_IMG"), Nothing)
             SlaveImage = MJ_Thumb.TH_Func_MINI(100, 69, "", 1, DSTIMG.Clone)
 
             QR = 80

@@ -636,7 +636,7 @@ Public Class school_006_mihon
                 ' This overload sizes the title font in points, at one eighth of the cell height.
                 msltG.DrawString(MJ_pram.school_set_ivent.title, _
                         New Font("ＭＳ ゴシック", giH / 8), Brushes.Black, 10, 10)
-                msltG.TranslateTransform(myW / 2, myH / 2 + moziv)
+                msltG.TranslateTransform(myW / 2, myH / 2 + (toriH - moziv) / 2)
             Else
                 msltG.TranslateTransform(myW / 2, myH / 2)
             End If
