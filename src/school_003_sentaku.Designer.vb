@@ -45,10 +45,9 @@ Partial Class school_003_sentaku
         '
         Me.ListBox1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.ListBox1.FormattingEnabled = True
-        Me.ListBox1.ItemHeight = 16
         Me.ListBox1.Location = New System.Drawing.Point(16, 34)
         Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.Size = New System.Drawing.Size(260, 212)
+        Me.ListBox1.Size = New System.Drawing.Size(260, 164)
         Me.ListBox1.TabIndex = 1
         '
         'Button1
@@ -65,7 +64,7 @@ Partial Class school_003_sentaku
         '
         Me.Label2.AutoSize = True
         Me.Label2.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label2.Location = New System.Drawing.Point(14, 258)
+        Me.Label2.Location = New System.Drawing.Point(14, 210)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(112, 15)
         Me.Label2.TabIndex = 3
@@ -74,14 +73,14 @@ Partial Class school_003_sentaku
         'TextBox1
         '
         Me.TextBox1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox1.Location = New System.Drawing.Point(16, 280)
+        Me.TextBox1.Location = New System.Drawing.Point(16, 232)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(260, 23)
         Me.TextBox1.TabIndex = 4
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(292, 274)
+        Me.Button2.Location = New System.Drawing.Point(292, 226)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(126, 36)
         Me.Button2.TabIndex = 5
@@ -91,7 +90,7 @@ Partial Class school_003_sentaku
         'Button3
         '
         Me.Button3.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.Button3.Location = New System.Drawing.Point(292, 210)
+        Me.Button3.Location = New System.Drawing.Point(292, 162)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(126, 36)
         Me.Button3.TabIndex = 6
@@ -101,7 +100,7 @@ Partial Class school_003_sentaku
         'school_003_sentaku
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.ClientSize = New System.Drawing.Size(436, 324)
+        Me.ClientSize = New System.Drawing.Size(436, 290)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button2)

@@ -695,6 +695,7 @@ Public Class school_006_mihon
         school_003_sentaku.Close()
         school_001.Close()
 
+        MJ_pram.Chice_NowPage = -1 '注文画面は1ページ目から
         p_052.Show()
 
     End Sub

@@ -97,7 +97,7 @@ Partial Class school_007_hanbai
         'school_007_hanbai
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.ClientSize = New System.Drawing.Size(362, 278)
+        Me.ClientSize = New System.Drawing.Size(362, 290)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button1)
