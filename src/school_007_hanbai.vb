@@ -12,11 +12,13 @@ Public Class school_007_hanbai
     Dim Doc As System.Xml.XmlDocument
 
     ''' <summary>
-    ''' Reads the event's settings into school_print_size and shows them; a size never registered
-    ''' shows its standard price.
+    ''' Reads the open event's settings into school_print_size and shows them; a size never
+    ''' registered shows its standard price. This runs on every showing, since school_004_toroku
+    ''' shows the same instance again, also after another event was opened.
     ''' </summary>
-    Private Sub school_007_hanbai_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub school_007_hanbai_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         Dim nd As System.Xml.XmlNode
+        If Not Visible Then Exit Sub
         Doc = school_004_toroku.Doc
         DataGridView1.Rows.Clear()
         For i As Integer = 0 To MJ_pram.school_print_size.Length - 1
