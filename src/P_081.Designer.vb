@@ -198,7 +198,7 @@ Partial Class P_081
         Me.GroupBox1.Text = "GroupBox1"
         'CheckBox4
         Me.CheckBox4.Appearance = System.Windows.Forms.Appearance.Button
-        Me.CheckBox4.Location = New System.Drawing.Point(196, 221)
+        Me.CheckBox4.Location = New System.Drawing.Point(6, 226)
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(41, 27)
         Me.CheckBox4.TabIndex = 62
@@ -207,16 +207,16 @@ Partial Class P_081
         Me.CheckBox4.UseVisualStyleBackColor = True
         'Label2
         Me.Label2.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label2.Location = New System.Drawing.Point(240, 224)
+        Me.Label2.Location = New System.Drawing.Point(52, 229)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(86, 20)
+        Me.Label2.Size = New System.Drawing.Size(140, 20)
         Me.Label2.TabIndex = 63
         Me.Label2.Text = "2008.00.00"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'NumericUpDown7
         Me.NumericUpDown7.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.NumericUpDown7.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown7.Location = New System.Drawing.Point(149, 224)
+        Me.NumericUpDown7.Location = New System.Drawing.Point(149, 202)
         Me.NumericUpDown7.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown7.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown7.Name = "NumericUpDown7"
@@ -227,7 +227,7 @@ Partial Class P_081
         'NumericUpDown1
         Me.NumericUpDown1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.NumericUpDown1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown1.Location = New System.Drawing.Point(8, 224)
+        Me.NumericUpDown1.Location = New System.Drawing.Point(8, 202)
         Me.NumericUpDown1.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown1.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown1.Name = "NumericUpDown1"
@@ -238,7 +238,7 @@ Partial Class P_081
         'NumericUpDown3
         Me.NumericUpDown3.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown3.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown3.Location = New System.Drawing.Point(102, 224)
+        Me.NumericUpDown3.Location = New System.Drawing.Point(102, 202)
         Me.NumericUpDown3.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown3.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown3.Name = "NumericUpDown3"
@@ -249,7 +249,7 @@ Partial Class P_081
         'NumericUpDown2
         Me.NumericUpDown2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown2.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown2.Location = New System.Drawing.Point(55, 224)
+        Me.NumericUpDown2.Location = New System.Drawing.Point(55, 202)
         Me.NumericUpDown2.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown2.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown2.Name = "NumericUpDown2"
@@ -259,26 +259,26 @@ Partial Class P_081
         Me.NumericUpDown2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         'Button2
         Me.Button2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button2.Location = New System.Drawing.Point(52, 257)
+        Me.Button2.Location = New System.Drawing.Point(264, 225)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(41, 34)
+        Me.Button2.Size = New System.Drawing.Size(62, 29)
         Me.Button2.TabIndex = 68
         Me.Button2.Text = "LAST"
         Me.Button2.UseVisualStyleBackColor = False
         'Label1
         Me.Label1.BackColor = System.Drawing.Color.White
         Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label1.Location = New System.Drawing.Point(202, 257)
+        Me.Label1.Location = New System.Drawing.Point(196, 258)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(36, 34)
+        Me.Label1.Size = New System.Drawing.Size(40, 34)
         Me.Label1.TabIndex = 69
         Me.Label1.Text = "◎"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'Button1
         Me.Button1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.Button1.Location = New System.Drawing.Point(6, 257)
+        Me.Button1.Location = New System.Drawing.Point(196, 225)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(41, 34)
+        Me.Button1.Size = New System.Drawing.Size(62, 29)
         Me.Button1.TabIndex = 70
         Me.Button1.Text = "機能"
         Me.Button1.UseVisualStyleBackColor = False
@@ -286,19 +286,19 @@ Partial Class P_081
         Me.PictureBox1.BackColor = System.Drawing.Color.White
         Me.PictureBox1.Location = New System.Drawing.Point(6, 17)
         Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(320, 200)
+        Me.PictureBox1.Size = New System.Drawing.Size(320, 180)
         Me.PictureBox1.TabIndex = 71
         Me.PictureBox1.TabStop = False
         'ComboBox1
         Me.ComboBox1.FormattingEnabled = True
-        Me.ComboBox1.Location = New System.Drawing.Point(98, 264)
+        Me.ComboBox1.Location = New System.Drawing.Point(6, 265)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(100, 20)
+        Me.ComboBox1.Size = New System.Drawing.Size(186, 20)
         Me.ComboBox1.TabIndex = 72
         'NumericUpDown6
         Me.NumericUpDown6.BackColor = System.Drawing.Color.White
         Me.NumericUpDown6.Font = New System.Drawing.Font("MS UI Gothic", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown6.Location = New System.Drawing.Point(242, 257)
+        Me.NumericUpDown6.Location = New System.Drawing.Point(242, 258)
         Me.NumericUpDown6.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.NumericUpDown6.Name = "NumericUpDown6"
         Me.NumericUpDown6.ReadOnly = True
@@ -328,7 +328,7 @@ Partial Class P_081
         Me.GroupBox2.Text = "GroupBox2"
         'CheckBox5
         Me.CheckBox5.Appearance = System.Windows.Forms.Appearance.Button
-        Me.CheckBox5.Location = New System.Drawing.Point(196, 221)
+        Me.CheckBox5.Location = New System.Drawing.Point(6, 226)
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(41, 27)
         Me.CheckBox5.TabIndex = 75
@@ -337,16 +337,16 @@ Partial Class P_081
         Me.CheckBox5.UseVisualStyleBackColor = True
         'Label3
         Me.Label3.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label3.Location = New System.Drawing.Point(240, 224)
+        Me.Label3.Location = New System.Drawing.Point(52, 229)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(86, 20)
+        Me.Label3.Size = New System.Drawing.Size(140, 20)
         Me.Label3.TabIndex = 76
         Me.Label3.Text = "2008.00.00"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'NumericUpDown4
         Me.NumericUpDown4.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.NumericUpDown4.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown4.Location = New System.Drawing.Point(149, 224)
+        Me.NumericUpDown4.Location = New System.Drawing.Point(149, 202)
         Me.NumericUpDown4.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown4.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown4.Name = "NumericUpDown4"
@@ -357,7 +357,7 @@ Partial Class P_081
         'NumericUpDown5
         Me.NumericUpDown5.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.NumericUpDown5.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown5.Location = New System.Drawing.Point(8, 224)
+        Me.NumericUpDown5.Location = New System.Drawing.Point(8, 202)
         Me.NumericUpDown5.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown5.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown5.Name = "NumericUpDown5"
@@ -368,7 +368,7 @@ Partial Class P_081
         'NumericUpDown8
         Me.NumericUpDown8.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown8.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown8.Location = New System.Drawing.Point(102, 224)
+        Me.NumericUpDown8.Location = New System.Drawing.Point(102, 202)
         Me.NumericUpDown8.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown8.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown8.Name = "NumericUpDown8"
@@ -379,7 +379,7 @@ Partial Class P_081
         'NumericUpDown9
         Me.NumericUpDown9.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown9.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown9.Location = New System.Drawing.Point(55, 224)
+        Me.NumericUpDown9.Location = New System.Drawing.Point(55, 202)
         Me.NumericUpDown9.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown9.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown9.Name = "NumericUpDown9"
@@ -389,26 +389,26 @@ Partial Class P_081
         Me.NumericUpDown9.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         'Button3
         Me.Button3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button3.Location = New System.Drawing.Point(52, 257)
+        Me.Button3.Location = New System.Drawing.Point(264, 225)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(41, 34)
+        Me.Button3.Size = New System.Drawing.Size(62, 29)
         Me.Button3.TabIndex = 81
         Me.Button3.Text = "LAST"
         Me.Button3.UseVisualStyleBackColor = False
         'Label4
         Me.Label4.BackColor = System.Drawing.Color.White
         Me.Label4.Font = New System.Drawing.Font("MS UI Gothic", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label4.Location = New System.Drawing.Point(202, 257)
+        Me.Label4.Location = New System.Drawing.Point(196, 258)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(36, 34)
+        Me.Label4.Size = New System.Drawing.Size(40, 34)
         Me.Label4.TabIndex = 82
         Me.Label4.Text = "◎"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'Button4
         Me.Button4.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.Button4.Location = New System.Drawing.Point(6, 257)
+        Me.Button4.Location = New System.Drawing.Point(196, 225)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(41, 34)
+        Me.Button4.Size = New System.Drawing.Size(62, 29)
         Me.Button4.TabIndex = 83
         Me.Button4.Text = "機能"
         Me.Button4.UseVisualStyleBackColor = False
@@ -416,19 +416,19 @@ Partial Class P_081
         Me.PictureBox2.BackColor = System.Drawing.Color.White
         Me.PictureBox2.Location = New System.Drawing.Point(6, 17)
         Me.PictureBox2.Name = "PictureBox2"
-        Me.PictureBox2.Size = New System.Drawing.Size(320, 200)
+        Me.PictureBox2.Size = New System.Drawing.Size(320, 180)
         Me.PictureBox2.TabIndex = 84
         Me.PictureBox2.TabStop = False
         'ComboBox2
         Me.ComboBox2.FormattingEnabled = True
-        Me.ComboBox2.Location = New System.Drawing.Point(98, 264)
+        Me.ComboBox2.Location = New System.Drawing.Point(6, 265)
         Me.ComboBox2.Name = "ComboBox2"
-        Me.ComboBox2.Size = New System.Drawing.Size(100, 20)
+        Me.ComboBox2.Size = New System.Drawing.Size(186, 20)
         Me.ComboBox2.TabIndex = 85
         'NumericUpDown10
         Me.NumericUpDown10.BackColor = System.Drawing.Color.White
         Me.NumericUpDown10.Font = New System.Drawing.Font("MS UI Gothic", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown10.Location = New System.Drawing.Point(242, 257)
+        Me.NumericUpDown10.Location = New System.Drawing.Point(242, 258)
         Me.NumericUpDown10.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.NumericUpDown10.Name = "NumericUpDown10"
         Me.NumericUpDown10.ReadOnly = True
@@ -458,7 +458,7 @@ Partial Class P_081
         Me.GroupBox3.Text = "GroupBox3"
         'CheckBox6
         Me.CheckBox6.Appearance = System.Windows.Forms.Appearance.Button
-        Me.CheckBox6.Location = New System.Drawing.Point(196, 221)
+        Me.CheckBox6.Location = New System.Drawing.Point(6, 226)
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(41, 27)
         Me.CheckBox6.TabIndex = 88
@@ -467,16 +467,16 @@ Partial Class P_081
         Me.CheckBox6.UseVisualStyleBackColor = True
         'Label5
         Me.Label5.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label5.Location = New System.Drawing.Point(240, 224)
+        Me.Label5.Location = New System.Drawing.Point(52, 229)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(86, 20)
+        Me.Label5.Size = New System.Drawing.Size(140, 20)
         Me.Label5.TabIndex = 89
         Me.Label5.Text = "2008.00.00"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'NumericUpDown11
         Me.NumericUpDown11.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.NumericUpDown11.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown11.Location = New System.Drawing.Point(149, 224)
+        Me.NumericUpDown11.Location = New System.Drawing.Point(149, 202)
         Me.NumericUpDown11.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown11.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown11.Name = "NumericUpDown11"
@@ -487,7 +487,7 @@ Partial Class P_081
         'NumericUpDown12
         Me.NumericUpDown12.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.NumericUpDown12.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown12.Location = New System.Drawing.Point(8, 224)
+        Me.NumericUpDown12.Location = New System.Drawing.Point(8, 202)
         Me.NumericUpDown12.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown12.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown12.Name = "NumericUpDown12"
@@ -498,7 +498,7 @@ Partial Class P_081
         'NumericUpDown13
         Me.NumericUpDown13.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown13.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown13.Location = New System.Drawing.Point(102, 224)
+        Me.NumericUpDown13.Location = New System.Drawing.Point(102, 202)
         Me.NumericUpDown13.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown13.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown13.Name = "NumericUpDown13"
@@ -509,7 +509,7 @@ Partial Class P_081
         'NumericUpDown14
         Me.NumericUpDown14.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown14.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown14.Location = New System.Drawing.Point(55, 224)
+        Me.NumericUpDown14.Location = New System.Drawing.Point(55, 202)
         Me.NumericUpDown14.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown14.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown14.Name = "NumericUpDown14"
@@ -519,26 +519,26 @@ Partial Class P_081
         Me.NumericUpDown14.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         'Button5
         Me.Button5.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button5.Location = New System.Drawing.Point(52, 257)
+        Me.Button5.Location = New System.Drawing.Point(264, 225)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(41, 34)
+        Me.Button5.Size = New System.Drawing.Size(62, 29)
         Me.Button5.TabIndex = 94
         Me.Button5.Text = "LAST"
         Me.Button5.UseVisualStyleBackColor = False
         'Label6
         Me.Label6.BackColor = System.Drawing.Color.White
         Me.Label6.Font = New System.Drawing.Font("MS UI Gothic", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label6.Location = New System.Drawing.Point(202, 257)
+        Me.Label6.Location = New System.Drawing.Point(196, 258)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(36, 34)
+        Me.Label6.Size = New System.Drawing.Size(40, 34)
         Me.Label6.TabIndex = 95
         Me.Label6.Text = "◎"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'Button6
         Me.Button6.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.Button6.Location = New System.Drawing.Point(6, 257)
+        Me.Button6.Location = New System.Drawing.Point(196, 225)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(41, 34)
+        Me.Button6.Size = New System.Drawing.Size(62, 29)
         Me.Button6.TabIndex = 96
         Me.Button6.Text = "機能"
         Me.Button6.UseVisualStyleBackColor = False
@@ -546,19 +546,19 @@ Partial Class P_081
         Me.PictureBox3.BackColor = System.Drawing.Color.White
         Me.PictureBox3.Location = New System.Drawing.Point(6, 17)
         Me.PictureBox3.Name = "PictureBox3"
-        Me.PictureBox3.Size = New System.Drawing.Size(320, 200)
+        Me.PictureBox3.Size = New System.Drawing.Size(320, 180)
         Me.PictureBox3.TabIndex = 97
         Me.PictureBox3.TabStop = False
         'ComboBox3
         Me.ComboBox3.FormattingEnabled = True
-        Me.ComboBox3.Location = New System.Drawing.Point(98, 264)
+        Me.ComboBox3.Location = New System.Drawing.Point(6, 265)
         Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Size = New System.Drawing.Size(100, 20)
+        Me.ComboBox3.Size = New System.Drawing.Size(186, 20)
         Me.ComboBox3.TabIndex = 98
         'NumericUpDown15
         Me.NumericUpDown15.BackColor = System.Drawing.Color.White
         Me.NumericUpDown15.Font = New System.Drawing.Font("MS UI Gothic", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown15.Location = New System.Drawing.Point(242, 257)
+        Me.NumericUpDown15.Location = New System.Drawing.Point(242, 258)
         Me.NumericUpDown15.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.NumericUpDown15.Name = "NumericUpDown15"
         Me.NumericUpDown15.ReadOnly = True
@@ -588,7 +588,7 @@ Partial Class P_081
         Me.GroupBox4.Text = "GroupBox4"
         'CheckBox7
         Me.CheckBox7.Appearance = System.Windows.Forms.Appearance.Button
-        Me.CheckBox7.Location = New System.Drawing.Point(196, 221)
+        Me.CheckBox7.Location = New System.Drawing.Point(6, 226)
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Size = New System.Drawing.Size(41, 27)
         Me.CheckBox7.TabIndex = 101
@@ -597,16 +597,16 @@ Partial Class P_081
         Me.CheckBox7.UseVisualStyleBackColor = True
         'Label17
         Me.Label17.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label17.Location = New System.Drawing.Point(240, 224)
+        Me.Label17.Location = New System.Drawing.Point(52, 229)
         Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(86, 20)
+        Me.Label17.Size = New System.Drawing.Size(140, 20)
         Me.Label17.TabIndex = 102
         Me.Label17.Text = "2008.00.00"
         Me.Label17.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'NumericUpDown16
         Me.NumericUpDown16.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.NumericUpDown16.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown16.Location = New System.Drawing.Point(149, 224)
+        Me.NumericUpDown16.Location = New System.Drawing.Point(149, 202)
         Me.NumericUpDown16.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown16.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown16.Name = "NumericUpDown16"
@@ -617,7 +617,7 @@ Partial Class P_081
         'NumericUpDown17
         Me.NumericUpDown17.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.NumericUpDown17.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown17.Location = New System.Drawing.Point(8, 224)
+        Me.NumericUpDown17.Location = New System.Drawing.Point(8, 202)
         Me.NumericUpDown17.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown17.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown17.Name = "NumericUpDown17"
@@ -628,7 +628,7 @@ Partial Class P_081
         'NumericUpDown18
         Me.NumericUpDown18.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown18.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown18.Location = New System.Drawing.Point(102, 224)
+        Me.NumericUpDown18.Location = New System.Drawing.Point(102, 202)
         Me.NumericUpDown18.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown18.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown18.Name = "NumericUpDown18"
@@ -639,7 +639,7 @@ Partial Class P_081
         'NumericUpDown19
         Me.NumericUpDown19.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown19.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown19.Location = New System.Drawing.Point(55, 224)
+        Me.NumericUpDown19.Location = New System.Drawing.Point(55, 202)
         Me.NumericUpDown19.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown19.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown19.Name = "NumericUpDown19"
@@ -649,26 +649,26 @@ Partial Class P_081
         Me.NumericUpDown19.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         'Button7
         Me.Button7.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button7.Location = New System.Drawing.Point(52, 257)
+        Me.Button7.Location = New System.Drawing.Point(264, 225)
         Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(41, 34)
+        Me.Button7.Size = New System.Drawing.Size(62, 29)
         Me.Button7.TabIndex = 107
         Me.Button7.Text = "LAST"
         Me.Button7.UseVisualStyleBackColor = False
         'Label18
         Me.Label18.BackColor = System.Drawing.Color.White
         Me.Label18.Font = New System.Drawing.Font("MS UI Gothic", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label18.Location = New System.Drawing.Point(202, 257)
+        Me.Label18.Location = New System.Drawing.Point(196, 258)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(36, 34)
+        Me.Label18.Size = New System.Drawing.Size(40, 34)
         Me.Label18.TabIndex = 108
         Me.Label18.Text = "◎"
         Me.Label18.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'Button8
         Me.Button8.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.Button8.Location = New System.Drawing.Point(6, 257)
+        Me.Button8.Location = New System.Drawing.Point(196, 225)
         Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(41, 34)
+        Me.Button8.Size = New System.Drawing.Size(62, 29)
         Me.Button8.TabIndex = 109
         Me.Button8.Text = "機能"
         Me.Button8.UseVisualStyleBackColor = False
@@ -676,19 +676,19 @@ Partial Class P_081
         Me.PictureBox4.BackColor = System.Drawing.Color.White
         Me.PictureBox4.Location = New System.Drawing.Point(6, 17)
         Me.PictureBox4.Name = "PictureBox4"
-        Me.PictureBox4.Size = New System.Drawing.Size(320, 200)
+        Me.PictureBox4.Size = New System.Drawing.Size(320, 180)
         Me.PictureBox4.TabIndex = 110
         Me.PictureBox4.TabStop = False
         'ComboBox4
         Me.ComboBox4.FormattingEnabled = True
-        Me.ComboBox4.Location = New System.Drawing.Point(98, 264)
+        Me.ComboBox4.Location = New System.Drawing.Point(6, 265)
         Me.ComboBox4.Name = "ComboBox4"
-        Me.ComboBox4.Size = New System.Drawing.Size(100, 20)
+        Me.ComboBox4.Size = New System.Drawing.Size(186, 20)
         Me.ComboBox4.TabIndex = 111
         'NumericUpDown20
         Me.NumericUpDown20.BackColor = System.Drawing.Color.White
         Me.NumericUpDown20.Font = New System.Drawing.Font("MS UI Gothic", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown20.Location = New System.Drawing.Point(242, 257)
+        Me.NumericUpDown20.Location = New System.Drawing.Point(242, 258)
         Me.NumericUpDown20.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.NumericUpDown20.Name = "NumericUpDown20"
         Me.NumericUpDown20.ReadOnly = True
@@ -718,7 +718,7 @@ Partial Class P_081
         Me.GroupBox5.Text = "GroupBox5"
         'CheckBox8
         Me.CheckBox8.Appearance = System.Windows.Forms.Appearance.Button
-        Me.CheckBox8.Location = New System.Drawing.Point(196, 221)
+        Me.CheckBox8.Location = New System.Drawing.Point(6, 226)
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(41, 27)
         Me.CheckBox8.TabIndex = 114
@@ -727,16 +727,16 @@ Partial Class P_081
         Me.CheckBox8.UseVisualStyleBackColor = True
         'Label19
         Me.Label19.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label19.Location = New System.Drawing.Point(240, 224)
+        Me.Label19.Location = New System.Drawing.Point(52, 229)
         Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(86, 20)
+        Me.Label19.Size = New System.Drawing.Size(140, 20)
         Me.Label19.TabIndex = 115
         Me.Label19.Text = "2008.00.00"
         Me.Label19.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'NumericUpDown21
         Me.NumericUpDown21.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.NumericUpDown21.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown21.Location = New System.Drawing.Point(149, 224)
+        Me.NumericUpDown21.Location = New System.Drawing.Point(149, 202)
         Me.NumericUpDown21.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown21.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown21.Name = "NumericUpDown21"
@@ -747,7 +747,7 @@ Partial Class P_081
         'NumericUpDown22
         Me.NumericUpDown22.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.NumericUpDown22.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown22.Location = New System.Drawing.Point(8, 224)
+        Me.NumericUpDown22.Location = New System.Drawing.Point(8, 202)
         Me.NumericUpDown22.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown22.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown22.Name = "NumericUpDown22"
@@ -758,7 +758,7 @@ Partial Class P_081
         'NumericUpDown23
         Me.NumericUpDown23.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown23.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown23.Location = New System.Drawing.Point(102, 224)
+        Me.NumericUpDown23.Location = New System.Drawing.Point(102, 202)
         Me.NumericUpDown23.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown23.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown23.Name = "NumericUpDown23"
@@ -769,7 +769,7 @@ Partial Class P_081
         'NumericUpDown24
         Me.NumericUpDown24.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown24.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown24.Location = New System.Drawing.Point(55, 224)
+        Me.NumericUpDown24.Location = New System.Drawing.Point(55, 202)
         Me.NumericUpDown24.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown24.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown24.Name = "NumericUpDown24"
@@ -779,26 +779,26 @@ Partial Class P_081
         Me.NumericUpDown24.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         'Button9
         Me.Button9.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button9.Location = New System.Drawing.Point(52, 257)
+        Me.Button9.Location = New System.Drawing.Point(264, 225)
         Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(41, 34)
+        Me.Button9.Size = New System.Drawing.Size(62, 29)
         Me.Button9.TabIndex = 120
         Me.Button9.Text = "LAST"
         Me.Button9.UseVisualStyleBackColor = False
         'Label20
         Me.Label20.BackColor = System.Drawing.Color.White
         Me.Label20.Font = New System.Drawing.Font("MS UI Gothic", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label20.Location = New System.Drawing.Point(202, 257)
+        Me.Label20.Location = New System.Drawing.Point(196, 258)
         Me.Label20.Name = "Label20"
-        Me.Label20.Size = New System.Drawing.Size(36, 34)
+        Me.Label20.Size = New System.Drawing.Size(40, 34)
         Me.Label20.TabIndex = 121
         Me.Label20.Text = "◎"
         Me.Label20.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'Button10
         Me.Button10.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.Button10.Location = New System.Drawing.Point(6, 257)
+        Me.Button10.Location = New System.Drawing.Point(196, 225)
         Me.Button10.Name = "Button10"
-        Me.Button10.Size = New System.Drawing.Size(41, 34)
+        Me.Button10.Size = New System.Drawing.Size(62, 29)
         Me.Button10.TabIndex = 122
         Me.Button10.Text = "機能"
         Me.Button10.UseVisualStyleBackColor = False
@@ -806,19 +806,19 @@ Partial Class P_081
         Me.PictureBox5.BackColor = System.Drawing.Color.White
         Me.PictureBox5.Location = New System.Drawing.Point(6, 17)
         Me.PictureBox5.Name = "PictureBox5"
-        Me.PictureBox5.Size = New System.Drawing.Size(320, 200)
+        Me.PictureBox5.Size = New System.Drawing.Size(320, 180)
         Me.PictureBox5.TabIndex = 123
         Me.PictureBox5.TabStop = False
         'ComboBox5
         Me.ComboBox5.FormattingEnabled = True
-        Me.ComboBox5.Location = New System.Drawing.Point(98, 264)
+        Me.ComboBox5.Location = New System.Drawing.Point(6, 265)
         Me.ComboBox5.Name = "ComboBox5"
-        Me.ComboBox5.Size = New System.Drawing.Size(100, 20)
+        Me.ComboBox5.Size = New System.Drawing.Size(186, 20)
         Me.ComboBox5.TabIndex = 124
         'NumericUpDown25
         Me.NumericUpDown25.BackColor = System.Drawing.Color.White
         Me.NumericUpDown25.Font = New System.Drawing.Font("MS UI Gothic", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown25.Location = New System.Drawing.Point(242, 257)
+        Me.NumericUpDown25.Location = New System.Drawing.Point(242, 258)
         Me.NumericUpDown25.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.NumericUpDown25.Name = "NumericUpDown25"
         Me.NumericUpDown25.ReadOnly = True
@@ -848,7 +848,7 @@ Partial Class P_081
         Me.GroupBox6.Text = "GroupBox6"
         'CheckBox9
         Me.CheckBox9.Appearance = System.Windows.Forms.Appearance.Button
-        Me.CheckBox9.Location = New System.Drawing.Point(196, 221)
+        Me.CheckBox9.Location = New System.Drawing.Point(6, 226)
         Me.CheckBox9.Name = "CheckBox9"
         Me.CheckBox9.Size = New System.Drawing.Size(41, 27)
         Me.CheckBox9.TabIndex = 127
@@ -857,16 +857,16 @@ Partial Class P_081
         Me.CheckBox9.UseVisualStyleBackColor = True
         'Label21
         Me.Label21.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label21.Location = New System.Drawing.Point(240, 224)
+        Me.Label21.Location = New System.Drawing.Point(52, 229)
         Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(86, 20)
+        Me.Label21.Size = New System.Drawing.Size(140, 20)
         Me.Label21.TabIndex = 128
         Me.Label21.Text = "2008.00.00"
         Me.Label21.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'NumericUpDown26
         Me.NumericUpDown26.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.NumericUpDown26.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown26.Location = New System.Drawing.Point(149, 224)
+        Me.NumericUpDown26.Location = New System.Drawing.Point(149, 202)
         Me.NumericUpDown26.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown26.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown26.Name = "NumericUpDown26"
@@ -877,7 +877,7 @@ Partial Class P_081
         'NumericUpDown27
         Me.NumericUpDown27.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.NumericUpDown27.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown27.Location = New System.Drawing.Point(8, 224)
+        Me.NumericUpDown27.Location = New System.Drawing.Point(8, 202)
         Me.NumericUpDown27.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown27.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown27.Name = "NumericUpDown27"
@@ -888,7 +888,7 @@ Partial Class P_081
         'NumericUpDown28
         Me.NumericUpDown28.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown28.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown28.Location = New System.Drawing.Point(102, 224)
+        Me.NumericUpDown28.Location = New System.Drawing.Point(102, 202)
         Me.NumericUpDown28.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown28.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown28.Name = "NumericUpDown28"
@@ -899,7 +899,7 @@ Partial Class P_081
         'NumericUpDown29
         Me.NumericUpDown29.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.NumericUpDown29.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown29.Location = New System.Drawing.Point(55, 224)
+        Me.NumericUpDown29.Location = New System.Drawing.Point(55, 202)
         Me.NumericUpDown29.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.NumericUpDown29.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.NumericUpDown29.Name = "NumericUpDown29"
@@ -909,26 +909,26 @@ Partial Class P_081
         Me.NumericUpDown29.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         'Button11
         Me.Button11.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button11.Location = New System.Drawing.Point(52, 257)
+        Me.Button11.Location = New System.Drawing.Point(264, 225)
         Me.Button11.Name = "Button11"
-        Me.Button11.Size = New System.Drawing.Size(41, 34)
+        Me.Button11.Size = New System.Drawing.Size(62, 29)
         Me.Button11.TabIndex = 133
         Me.Button11.Text = "LAST"
         Me.Button11.UseVisualStyleBackColor = False
         'Label22
         Me.Label22.BackColor = System.Drawing.Color.White
         Me.Label22.Font = New System.Drawing.Font("MS UI Gothic", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label22.Location = New System.Drawing.Point(202, 257)
+        Me.Label22.Location = New System.Drawing.Point(196, 258)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(36, 34)
+        Me.Label22.Size = New System.Drawing.Size(40, 34)
         Me.Label22.TabIndex = 134
         Me.Label22.Text = "◎"
         Me.Label22.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'Button12
         Me.Button12.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.Button12.Location = New System.Drawing.Point(6, 257)
+        Me.Button12.Location = New System.Drawing.Point(196, 225)
         Me.Button12.Name = "Button12"
-        Me.Button12.Size = New System.Drawing.Size(41, 34)
+        Me.Button12.Size = New System.Drawing.Size(62, 29)
         Me.Button12.TabIndex = 135
         Me.Button12.Text = "機能"
         Me.Button12.UseVisualStyleBackColor = False
@@ -936,19 +936,19 @@ Partial Class P_081
         Me.PictureBox6.BackColor = System.Drawing.Color.White
         Me.PictureBox6.Location = New System.Drawing.Point(6, 17)
         Me.PictureBox6.Name = "PictureBox6"
-        Me.PictureBox6.Size = New System.Drawing.Size(320, 200)
+        Me.PictureBox6.Size = New System.Drawing.Size(320, 180)
         Me.PictureBox6.TabIndex = 136
         Me.PictureBox6.TabStop = False
         'ComboBox6
         Me.ComboBox6.FormattingEnabled = True
-        Me.ComboBox6.Location = New System.Drawing.Point(98, 264)
+        Me.ComboBox6.Location = New System.Drawing.Point(6, 265)
         Me.ComboBox6.Name = "ComboBox6"
-        Me.ComboBox6.Size = New System.Drawing.Size(100, 20)
+        Me.ComboBox6.Size = New System.Drawing.Size(186, 20)
         Me.ComboBox6.TabIndex = 137
         'NumericUpDown30
         Me.NumericUpDown30.BackColor = System.Drawing.Color.White
         Me.NumericUpDown30.Font = New System.Drawing.Font("MS UI Gothic", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.NumericUpDown30.Location = New System.Drawing.Point(242, 257)
+        Me.NumericUpDown30.Location = New System.Drawing.Point(242, 258)
         Me.NumericUpDown30.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.NumericUpDown30.Name = "NumericUpDown30"
         Me.NumericUpDown30.ReadOnly = True
