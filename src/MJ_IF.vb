@@ -449,7 +449,7 @@ Module MJ_IF
             End If
             PctBox_Hiritsu_INPICT = MJ_pram.Sel_Img(selNo).Hiritsu
         End If
-        pic = Image.FromFile(tp)
+        pic = Image.FromFile(Path.GetFullPath(tp))
         ' TY is 0 for landscape. Square photos count as portrait.
         If pic.Width > pic.Height Then
             MJ_pram.Sel_Img(selNo).TY = 0

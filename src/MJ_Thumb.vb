@@ -369,7 +369,8 @@ Module MJ_Thumb
         End If
 
 
-        canvas.Save(FN, ImgEncoder, myEncoderParameters)
+        ' GetFullPath gives GDI+ the path as the file functions above see it (\ under Mono).
+        canvas.Save(System.IO.Path.GetFullPath(FN), ImgEncoder, myEncoderParameters)
 
 
         ' canvas is disposed only after a successful save; the caller must not use it afterwards.
