@@ -70,9 +70,10 @@ Public Class OrderDialogTests
         Dim seen As Form = Nothing
         WhenShown(Of P_090)(Sub(d)
                                 seen = d
-                                d.NumericUpDown1.Value = 3
+                                ' 数字を打ち込んだ形で
+                                d.NumericUpDown1.Text = "3"
                                 d.NumericUpDown4.Value = -2
-                                d.NumericUpDown6.Value = 2
+                                d.NumericUpDown6.Text = "2"
                                 d.Button1.PerformClick()
                             End Sub)
         Mouse(f.IF_order_pictbox(1), "MouseUp")
