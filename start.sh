@@ -22,7 +22,8 @@ if [ ! -f "$cfg/user.config" ]; then
   } > "$cfg/user.config"
 fi
 port=${STANDIN_PORT:-18080}
-/usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -d "$run/server/up" -u shop17 -P print17 -w >"$run/ftp.log" 2>&1 &
+# The FTP root is the stand-in's state folder, so ftpdef's /up is its upload folder server/up.
+/usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -d "$run/server" -u shop17 -P print17 -w >"$run/ftp.log" 2>&1 &
 ftp=$!
 mono "$top/stubs/OrderServer/bin/Debug/net48/OrderServer.exe" "$port" "$top/stubs/data" "$run/server" >"$run/standin.log" 2>&1 &
 standin=$!

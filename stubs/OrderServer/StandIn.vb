@@ -5,7 +5,7 @@ Imports System.Net
 Imports System.Text
 Imports System.Collections.Specialized
 
-Public Class StandIn
+Partial Public Class StandIn
     Private ReadOnly listener As New HttpListener
     ''' <summary>The stand-in's data files: 17_*.dat and shop.txt.</summary>
     Public ReadOnly DataDir As String
@@ -72,7 +72,9 @@ Public Class StandIn
                 Select Case mode
                     Case "top" : Return Top()
                     Case "file" : Return Files(form)
+                    Case "gazoupin" : Return Register(form)
                 End Select
+            Case path.EndsWith("/fileup.php") : Return FileUp(req)
         End Select
         Return Nothing
     End Function
