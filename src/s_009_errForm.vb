@@ -280,6 +280,8 @@ Public Class s_009_errForm
             ret = p.Send(s)
         Catch ex As System.Net.NetworkInformation.PingException
             Return False
+        Catch ex As System.Net.Sockets.SocketException ' Mono: 名前が引けない時
+            Return False
         End Try
 
         'pingの返答がある場合
