@@ -380,6 +380,7 @@ Public Class s_007_UpLoad
 
                 If uploadDa = False Then
                     If GoFlg = False Then
+                        start.Close()
                         Exit Sub
                     End If
                     Thread.Sleep(2000)
