@@ -27,7 +27,7 @@ Public Class SendTests
                             ftpPort, Ready().StateDir, s("ftpuser"), s("ftppass"))) With {.UseShellExecute = False, .RedirectStandardError = True})
         AddHandler ftp.ErrorDataReceived, Sub(o, e) ftpLog.Enqueue(e.Data)
         ftp.BeginErrorReadLine()
-        While Not ftpLog.Any(Function(l) l IsNot Nothing AndAlso l.Contains("starting FTP server"))
+        While Not ftp.HasExited AndAlso Not ftpLog.Any(Function(l) l IsNot Nothing AndAlso l.Contains("starting FTP server"))
             Threading.Thread.Sleep(100)
         End While
     End Sub
