@@ -73,9 +73,11 @@ Partial Public Class StandIn
                     Case "top" : Return Top()
                     Case "file" : Return Files(form)
                     Case "logon=1" : Return Logon(form)
+                    Case "gazoupin" : Return Register(form)
                 End Select
             Case host = "postcode.example" AndAlso path = "/postno/postno/postinfo.php"
                 Return Postcode(form)
+            Case path.EndsWith("/fileup.php") : Return FileUp(req)
         End Select
         Return Nothing
     End Function
