@@ -139,7 +139,7 @@ Partial Class n_001
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(540, 416)
+        Me.ClientSize = New System.Drawing.Size(540, 440)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button1)

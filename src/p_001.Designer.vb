@@ -112,7 +112,7 @@ Partial Class p_001
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(340, 384)
+        Me.ClientSize = New System.Drawing.Size(340, 408)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button6)
         Me.Controls.Add(Me.Button5)
