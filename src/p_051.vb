@@ -75,7 +75,8 @@ Public Class p_051
     ''' <summary>
     ''' Goes on by the mode: multi print makes its sheets in multi_002_load; a plain order takes the
     ''' ticked sizes into auto_size, sets Chice_NowPage to -1 and lets p_052 load the photos and
-    ''' open the order screen.
+    ''' open the order screen; postcards take the ticked sizes the same way and V_001_Form.Post_IN
+    ''' makes one postcard entry per photo at the first of them.
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If MJ_pram.Dragfilelist.Count = 0 Then
@@ -103,7 +104,12 @@ Public Class p_051
             Next
             MJ_pram.Chice_NowPage = -1
             Me.Close()
-            p_052.Show()
+            If MJ_pram.prm_PostCard_ON_PFF = True Then
+                ' ポストカード
+                V_001_Form.Post_IN()
+            Else
+                p_052.Show()
+            End If
         End If
     End Sub
 

@@ -39,10 +39,10 @@ Public Class VarietyTests
         MJ_pram.prm_PostCard_ON_PFF = False
         Forms.multi_001.Show()
         Assert.Equal("4分割 (L)", Forms.multi_001.ComboBox2.Text)
-        ' p_051's 次へ in multi mode: the photos, then multi_002_load
-        MJ_pram.Dragfilelist.Clear()
+        ' 画像選択 -> p_051 with a folder of six photos -> 次へ -> multi_002_load
+        Forms.multi_001.Button1.PerformClick()
         MJ_pram.Dragfilelist.Add(Photos(6, 600, 400))
-        Forms.multi_002_load.Show()
+        Forms.p_051.Button3.PerformClick()
         Assert.Equal(2, MJ_pram.Sel_Img_variety.Length)
         Using sheet As Image = Image.FromFile(Path.GetFullPath(MJ_pram.Sel_Img_variety(1).Fil_Path))
             Assert.Equal(CInt(876 * MJ_pram.Print_Margin), sheet.Width)
@@ -63,16 +63,14 @@ Public Class VarietyTests
         StartProgram()
         MJ_pram.Sel_Img_variety = Nothing
         MJ_pram.prm_Multi_print_ON_PFF = False
-        MJ_pram.prm_PostCard_ON_PFF = True
         File.WriteAllText(Path.Combine(My.Settings.setting_fld, "csv401Customar"),
                           """1000001"",""東京都"",""千代田区"",""丸の内1"",""ビル3F"",""見本花子"",""h@example.jp"",""0312345678""" & vbCrLf)
-        ' p_051's 次へ in postcard mode: two photos at size L
-        ReDim MJ_pram.auto_size(0)
-        MJ_pram.auto_size(0).size_listINDEX = 0
-        MJ_pram.auto_size(0).size_Name = "L"
-        MJ_pram.Dragfilelist.Clear()
+        ' ポストカード -> p_051 with two photos at size L -> 次へ
+        Forms.p_001.Show()
+        Forms.p_001.Button3.PerformClick()
         MJ_pram.Dragfilelist.Add(Photos(2, 600, 400))
-        Forms.V_001_Form.Post_IN()
+        Forms.p_051.CheckedListBox1.SetItemChecked(0, True)
+        Forms.p_051.Button3.PerformClick()
         Assert.Equal(2, MJ_pram.Sel_Img_variety.Length)
         Assert.Equal(MJ_pram.Mode.Post, MJ_pram.Sel_Img_variety(1).Mode)
         Assert.Equal(30, MJ_pram.Sel_Img_variety(1).Order_tanka)
