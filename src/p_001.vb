@@ -18,9 +18,12 @@ Public Class p_001
     End Sub
 
     ''' <summary>
-    ''' Multi print: multi_001 sets its own mode flag on load.
+    ''' Multi print: multi_001 sets its own mode flag on load; no postcard mode is left from an
+    ''' earlier visit.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' マルチプリント（ポストカードモード解除）
+        MJ_pram.prm_PostCard_ON_PFF = False
         Me.Close()
         multi_001.Show()
     End Sub

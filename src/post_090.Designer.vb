@@ -197,7 +197,7 @@ Partial Class post_090
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(648, 466)
+        Me.ClientSize = New System.Drawing.Size(648, 490)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button2)

@@ -1,4 +1,12 @@
 Public Class VarietyTests
+    Implements IDisposable
+
+    ''' <summary>Leaves no multi-print or postcard mode to the other tests.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        MJ_pram.prm_Multi_print_ON_PFF = False
+        MJ_pram.prm_PostCard_ON_PFF = False
+    End Sub
+
     Private Shared ReadOnly Property Forms As My.MyProject.MyForms
         Get
             Return My.MyProject.Forms
