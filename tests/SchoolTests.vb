@@ -179,9 +179,9 @@ Public Class SchoolTests
             Assert.Null(failed)
             Dim sheet As String = Path.Combine(My.Settings.school_fld, "入学式", "sample", "0001.jpg")
             Assert.Equal({sheet}, MJ_pram.Dragfilelist.Cast(Of String)())
-            ' 2L at 320 dpi; both rows of red photos lie on the sheet
+            ' 2L (178 mm wide) at 320 dpi; both rows of red photos lie on the sheet
             Using b As New Bitmap(sheet)
-                Assert.Equal(1600, b.Width)
+                Assert.Equal(2243, b.Width)
                 For Each y As Single In {0.33F, 0.75F}
                     Assert.InRange(b.GetPixel(800, CInt(b.Height * y)).G, 0, 90)
                 Next

@@ -31,6 +31,10 @@ Friend Module TestEnv
             server.Start()
             WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
         End If
+        ' Each test begins with no order screen of an earlier test left open.
+        For Each frm As Form In Application.OpenForms.OfType(Of IF_Frm)().Cast(Of Form)().ToArray()
+            frm.Dispose()
+        Next
         For Each f As String In {"system", "soft", "order", "school", "setting"}
             Directory.CreateDirectory(Path.Combine(root, f))
         Next
