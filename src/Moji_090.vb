@@ -1231,8 +1231,9 @@ Public Class Moji_090
             '-------------------
         Else
 
-            ' The normal flow saves the master as "Moji_" plus the source name in soft_fld.
-            MsterThumbFile = My.Settings.soft_fld + "\" + "Moji_" + nm
+            ' The normal flow saves the master in soft_fld as "Moji_", the new entry's five-digit
+            ' index, "_" and the source name, so a second picture from the same photo keeps the first.
+            MsterThumbFile = My.Settings.soft_fld + "\" + "Moji_" + Format(If(Sel_Img Is Nothing, 0, Sel_Img.Length), "00000") + "_" + nm
             '----------------------------------
             If Sel_Img Is Nothing Then
                 ReDim Sel_Img(0)
