@@ -47,22 +47,27 @@ Public Class TextOnPhotoTests
             g.Clear(Color.SteelBlue)
             bmp.Save(photo, Imaging.ImageFormat.Jpeg)
         End Using
-        ' ダイアログの代わりにパスを置き、Shown の読込で写真を読む
-        MJ_pram.prm_IMG_Path = photo
-        GetType(Moji_090).GetMethod("Moji_090_Shown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
-        frm.TextBox1.Text = "TEXT"
-        frm.NumericUpDown22.Value = 60
-        frm.NumericUpDown10.Value = 150
         frm.NumericUpDown6.Value = 2
-        Answering(Sub() frm.Button40.PerformClick())
+        ' 同じ写真から二枚作る。ダイアログの代わりにパスを置き、Shown の読込で写真を読む
+        For Each text As String In {"TEXT", "TWO"}
+            MJ_pram.prm_IMG_Path = photo
+            GetType(Moji_090).GetMethod("Moji_090_Shown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
+            frm.TextBox1.Text = text
+            frm.NumericUpDown22.Value = 60
+            frm.NumericUpDown10.Value = 150
+            Answering(Sub() frm.Button40.PerformClick())
+        Next
         frm.Button1.PerformClick()
         Application.DoEvents()
 
         Assert.True(Forms.P_082.Visible)
-        Assert.Equal(1, MJ_pram.Sel_Img.Length)
-        Assert.Equal("Moji_photo.jpg", Forms.P_082.IF_order_GrpBox(0).Text)
-        Assert.Equal(2, Forms.P_082.IF_order_btn(0).Value)
-        Assert.NotNull(Forms.P_082.IF_order_pictbox(0).Image)
+        Assert.Equal(2, MJ_pram.Sel_Img.Length)
+        Assert.NotEqual(MJ_pram.Sel_Img(0).Fil_Path, MJ_pram.Sel_Img(1).Fil_Path)
+        For i As Integer = 0 To 1
+            Assert.Equal(MJ_pram.Sel_Img(i).Fil_Name, Forms.P_082.IF_order_GrpBox(i).Text)
+            Assert.Equal(2, Forms.P_082.IF_order_btn(i).Value)
+            Assert.NotNull(Forms.P_082.IF_order_pictbox(i).Image)
+        Next
         ' 一色の写真なので、濃い画素は書いた文字
         Using made As New Bitmap(Path.GetFullPath(MJ_pram.Sel_Img(0).Fil_Path))
             Dim dark As Integer = 0
