@@ -42,7 +42,8 @@ Public Class post_090
     End Sub
 
     ''' <summary>
-    ''' Reads the photo into memory (the file stays free) and redraws the preview.
+    ''' Reads the photo into memory (the file stays free), turns the card the way the photo stands
+    ''' and redraws the preview.
     ''' </summary>
     Private Sub Photo_IN(ByVal path As String)
         If Not Photo_IMG Is Nothing Then Photo_IMG.Dispose()
@@ -50,6 +51,12 @@ Public Class post_090
         Using src As Image = Image.FromFile(IO.Path.GetFullPath(Photo_Path))
             Photo_IMG = New Bitmap(src)
         End Using
+        ' はがきの向きは写真に合わせる
+        If (Photo_IMG.Height > Photo_IMG.Width) <> (Card_H > Card_W) Then
+            Dim t As Integer = Card_W
+            Card_W = Card_H
+            Card_H = t
+        End If
         Preview()
     End Sub
 
@@ -103,8 +110,9 @@ Public Class post_090
     End Sub
 
     ''' <summary>
-    ''' 作成: saves the card at the size's W x H under soft_fld as the entry's Fil_Path, its
-    ''' thumbnail as Exif_Thumb, sets the count, redraws the slot on V_001_Form and closes.
+    ''' 作成: saves the card at the size's W x H (turned with the photo) under soft_fld as the
+    ''' entry's Fil_Path, its thumbnail as Exif_Thumb, sets the count, redraws the slot on
+    ''' V_001_Form and closes.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim no As Integer = V_001_Form.Chice_VaraSelNo

@@ -53,7 +53,7 @@ Public Class VarietyTests
         Forms.p_051.Button3.PerformClick()
         Assert.Equal(2, MJ_pram.Sel_Img_variety.Length)
         Using sheet As Image = Image.FromFile(Path.GetFullPath(MJ_pram.Sel_Img_variety(1).Fil_Path))
-            Assert.Equal(CInt(876 * MJ_pram.Print_Margin), sheet.Width)
+            Assert.Equal(CInt(1250 * MJ_pram.Print_Margin), sheet.Width)
         End Using
         Assert.Equal("2", Forms.V_001_Form.Label9.Text)
         Assert.True(Forms.V_001_Form.GroupBox2.Visible)
@@ -73,10 +73,10 @@ Public Class VarietyTests
         MJ_pram.prm_Multi_print_ON_PFF = False
         File.WriteAllText(Path.Combine(My.Settings.setting_fld, "csv401Customar"),
                           """1000001"",""東京都"",""千代田区"",""丸の内1"",""ビル3F"",""見本花子"",""h@example.jp"",""0312345678""" & vbCrLf)
-        ' ポストカード -> p_051 with two photos at size L -> 次へ
+        ' ポストカード -> p_051 with two upright photos at size L -> 次へ
         Forms.p_001.Show()
         Forms.p_001.Button3.PerformClick()
-        MJ_pram.Dragfilelist.Add(Photos(2, 600, 400))
+        MJ_pram.Dragfilelist.Add(Photos(2, 400, 600))
         Forms.p_051.CheckedListBox1.SetItemChecked(0, True)
         Forms.p_051.Button3.PerformClick()
         Assert.Equal(2, MJ_pram.Sel_Img_variety.Length)
