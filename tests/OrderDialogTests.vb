@@ -39,9 +39,12 @@ Public Class OrderDialogTests
     ''' <summary>Runs act on the dialog T as soon as it shows (it blocks the caller); keeps what it throws.</summary>
     Private Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
         Dim tm As New Timer With {.Interval = 100}
+        Dim seen As Form = Nothing
         AddHandler tm.Tick, Sub()
                                 Dim d As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
                                 If d Is Nothing Then Exit Sub
+                                ' 次の刻みまで待ち、表示処理が終わってから操作する
+                                If d IsNot seen Then seen = d : Exit Sub
                                 tm.Stop()
                                 Try
                                     act(d)

@@ -16,9 +16,12 @@ Public Class SchoolTests
     ''' <summary>Runs act on the modal dialog as soon as it shows (it blocks the caller); keeps what it throws.</summary>
     Private Sub OnDialog(ByVal act As Action(Of Form))
         Dim tm As New Timer With {.Interval = 100}
+        Dim seen As Form = Nothing
         AddHandler tm.Tick, Sub()
                                 Dim d As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
                                 If d Is Nothing Then Exit Sub
+                                ' 次の刻みまで待ち、表示処理が終わってから操作する
+                                If d IsNot seen Then seen = d : Exit Sub
                                 tm.Stop()
                                 Try
                                     act(d)
