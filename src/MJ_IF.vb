@@ -223,10 +223,11 @@ Module MJ_IF
         ToolTip1.ShowAlways = True
         ToolTip1.ToolTipTitle = "この写真のファイル名"
         ' -1 means no page was kept, so the first page opens. A page set earlier, as when
-        ' switching layout, is kept.
+        ' switching layout, is kept where the new layout has it, else its last page opens.
         If MJ_pram.Chice_NowPage = -1 Then
             MJ_pram.Chice_NowPage = PageNo(Chice_SelNo)
         End If
+        If MJ_pram.Chice_NowPage > CInt(fm.IF_lbl_page_TTL.Text) Then MJ_pram.Chice_NowPage = CInt(fm.IF_lbl_page_TTL.Text)
         Disply_On()
     End Sub
     '

@@ -97,8 +97,7 @@ Public Class p_052
             ' new, indices 5 to 7 are filled.
             ReDim Preserve Sel_Img((c_num + path_list.Count) - 1)
         End If
-        ' This holds only this batch's count, not the array total.
-        Ttl_Image = path_list.Count 'ファイル枚数を追加 2013/12/18
+        Ttl_Image = Sel_Img.Length 'ファイル枚数を追加 2013/12/18
 
         ProgressBar1.Maximum = path_list.Count
         For i As Integer = c_num To (c_num + path_list.Count) - 1

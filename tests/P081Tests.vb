@@ -42,10 +42,12 @@ Public Class P081Tests
         MouseUp(f.IF_order_btn(5))
         Assert.Equal(3, MJ_pram.Sel_Img(5).Fil_Order(0).order_count)
 
+        MouseUp(f.IF_btn_ord_NXT)
         MouseUp(f.IF_rdo_M)
         f = Screen_Now()
         Assert.IsType(Of P_082)(f)
         Assert.Equal("1", f.IF_lbl_page_TTL.Text)
+        Assert.Equal("1", f.IF_lbl_page_NOW.Text)
         Assert.Equal(3D, f.IF_order_btn(5).Value)
 
         MouseUp(f.IF_rdo_S)
