@@ -759,7 +759,7 @@ Public Class s_007_UpLoad
                         ' the camera name.
                         s01 = Format(c_cnt, "000_") & Sel_Img(lp).Fil_Order(val).order_count & "<" & Sel_Img(lp).Fil_Name & ">"
 
-                        If ExifRead.ObjExif.ExifCamera = "" AndAlso ExifRead.ObjExif.ExifCamera Is Nothing Then
+                        If ExifRead.ObjExif.ExifCamera = "" OrElse ExifRead.ObjExif.ExifCamera Is Nothing Then
 
                         Else
 
@@ -771,22 +771,22 @@ Public Class s_007_UpLoad
 
                         Dim s02 As String = ""
 
-                        If ExifRead.ObjExif.ExifSSpeed = "" AndAlso ExifRead.ObjExif.ExifSSpeed Is Nothing Then
+                        If ExifRead.ObjExif.ExifSSpeed = "" OrElse ExifRead.ObjExif.ExifSSpeed Is Nothing Then
                         Else
                             s02 = s02 & "S:" & Trim(ExifRead.ObjExif.ExifSSpeed)
                         End If
 
-                        If ExifRead.ObjExif.ExifFNomber = "" AndAlso ExifRead.ObjExif.ExifFNomber Is Nothing Then
+                        If ExifRead.ObjExif.ExifFNomber = "" OrElse ExifRead.ObjExif.ExifFNomber Is Nothing Then
                         Else
                             s02 = s02 & "F:" & Trim(ExifRead.ObjExif.ExifFNomber)
                         End If
 
-                        If ExifRead.ObjExif.ExifIso = "" AndAlso ExifRead.ObjExif.ExifIso Is Nothing Then
+                        If ExifRead.ObjExif.ExifIso = "" OrElse ExifRead.ObjExif.ExifIso Is Nothing Then
                         Else
                             s02 = s02 & "I:" & Trim(ExifRead.ObjExif.ExifIso)
                         End If
 
-                        If ExifRead.ObjExif.ExifDate = "" AndAlso ExifRead.ObjExif.ExifDate Is Nothing Then
+                        If ExifRead.ObjExif.ExifDate = "" OrElse ExifRead.ObjExif.ExifDate Is Nothing Then
                         Else
                             s02 = s02 & "D:" & ExifRead.ObjExif.ExifDate
                         End If
