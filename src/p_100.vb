@@ -351,6 +351,7 @@ Public Class p_100
 
             Dim kihon_Price As Integer = 0
             Dim soryo_Price As Integer = 0
+            Kakunin.Price_kihon = 0
 
             Dim v1 As Integer
 
@@ -431,6 +432,7 @@ Public Class p_100
             Next
 
             Dim siharai_Price As Integer = 0
+            Kakunin.Price_tesuuryo = 0
 
             ' ComboBox3.Visible was just set from the chosen delivery method, so the shipping loop
             ' has to run before this check.
@@ -721,6 +723,7 @@ Public Class p_100
 
         My.Settings.input_tel = Me.TextBox9.Text
 
+        Kakunin.OrderName = ""
         If Trim(Me.TextBox3.Text) <> "送り先と同じ" Then
             If Trim(Me.TextBox3.Text) <> "" Then
                 Kakunin.OrderName = Trim(Me.TextBox3.Text)
@@ -728,16 +731,13 @@ Public Class p_100
 
         End If
 
-        Kakunin.OrderName = Me.TextBox3.Text
-
+        Kakunin.OrderNameAdress = ""
         If Trim(Me.TextBox10.Text) <> "送り先と同じ" Then
             If Trim(Me.TextBox10.Text) <> "" Then
                 Kakunin.OrderNameAdress = Trim(Me.TextBox10.Text)
             End If
 
         End If
-
-        Kakunin.OrderNameAdress = Trim(Me.TextBox10.Text)
 
         Kakunin.Comment = Me.RichTextBox2.Text
 

@@ -106,6 +106,36 @@ Public Class CheckoutTests
     End Sub
 
     <Fact>
+    Public Sub Final_check_keeps_only_the_chosen_fees_and_leaves_the_placeholder_orderer_empty()
+        ToP100()
+        With Forms.p_100
+            .TextBox1.Text = "100"
+            .TextBox2.Text = "0001"
+            .Button1.PerformClick()
+            .TextBox7.Text = "Hanako"
+            .TextBox8.Text = "hanako@example.com"
+            .TextBox9.Text = "0312345678"
+            ' 宅配便・代金引換 (基本料金と手数料あり) から 店頭受取 へ
+            .ComboBox2.SelectedItem = "店頭受取"
+            GetType(p_100).GetMethod("Data_Refresh", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.p_100, Nothing)
+            ' 登録の問いは閉じ、最終確認は 戻る
+            Using t As New Timer With {.Interval = 200}
+                AddHandler t.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                           If f.GetType().Name = "MessageBoxForm" Then f.Close()
+                                           If TypeOf f Is s_0061_ReCheck AndAlso f.Visible Then CType(f, s_0061_ReCheck).Button2.PerformClick()
+                                       Next
+                                   End Sub
+                t.Start()
+                .Button6.PerformClick()
+            End Using
+        End With
+        Assert.Equal({0, 0}, {Kakunin.Price_kihon, Kakunin.Price_tesuuryo})
+        Assert.Equal({"", ""}, {Kakunin.OrderName, Kakunin.OrderNameAdress})
+        Forms.p_100.Close()
+    End Sub
+
+    <Fact>
     Public Sub Address_book_gives_back_all_7_digits()
         Ready()
         ' 最終確認で保存される形の1行
