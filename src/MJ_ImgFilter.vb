@@ -73,8 +73,11 @@ Module MJ_ImgFilter
 
         img_bin = read_file(Img_path)
         ' ImageConverter builds the image from the byte array. read_file has already closed its
-        ' stream, so the returned image does not hold the file open.
-        Load_image = CType(img_conv.ConvertFrom(img_bin), Image)
+        ' stream, so the returned image does not hold the file open. A Bitmap copy of it is handed
+        ' back, since libgdiplus fails to rotate the converted image itself.
+        Using conv_img As Image = CType(img_conv.ConvertFrom(img_bin), Image)
+            Load_image = New Bitmap(conv_img)
+        End Using
 
         'バイナリーデータは捨てる
         img_bin = Nothing

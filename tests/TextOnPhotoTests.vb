@@ -52,6 +52,8 @@ Public Class TextOnPhotoTests
         For Each text As String In {"TEXT", "TWO"}
             MJ_pram.prm_IMG_Path = photo
             GetType(Moji_090).GetMethod("Moji_090_Shown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
+            ' 一枚目は -90 度回して作る
+            If text = "TEXT" Then frm.RadioButton5.PerformClick()
             frm.TextBox1.Text = text
             frm.NumericUpDown22.Value = 60
             frm.NumericUpDown10.Value = 150
@@ -70,6 +72,7 @@ Public Class TextOnPhotoTests
         Next
         ' 一色の写真なので、濃い画素は書いた文字
         Using made As New Bitmap(Path.GetFullPath(MJ_pram.Sel_Img(0).Fil_Path))
+            Assert.True(made.Height > made.Width, made.Size.ToString())
             Dim dark As Integer = 0
             For x As Integer = 0 To made.Width - 1 Step 2
                 If made.GetPixel(x, made.Height \ 2).GetBrightness() < 0.2 Then dark += 1
