@@ -511,6 +511,9 @@ Public Class Moji_090
         ' Long side over short side, so it is always at least 1 and compares directly with the
         ' print ratios.
         PICT_HIRITSU = Math.Max(Big_IMG.Width, Big_IMG.Height) / Math.Min(Big_IMG.Width, Big_IMG.Height)
+        ' Every loaded image starts unturned, with the 0 button pressed.
+        Rotate = 0
+        RadioButton10.Checked = True
         '--------------------------------------------------------------------
     End Sub
     '-------------------
@@ -1242,6 +1245,7 @@ Public Class Moji_090
                 ' Grows the list by one; the new image is always the last entry.
                 ReDim Preserve Sel_Img(Sel_Img.Length)     'ファイルネームリーストボックスを追加
             End If
+            Ttl_Image = Sel_Img.Length
 
             With Sel_Img(Sel_Img.Length - 1)
                 Dim IMG_Walk As Image = MJ_Thumb.TH_FncThumb(DSTIMG, 186, 152)    'ウォークダイアログ用サムネイルＩＭＧ作成

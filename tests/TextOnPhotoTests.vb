@@ -52,8 +52,8 @@ Public Class TextOnPhotoTests
         For Each text As String In {"TEXT", "TWO"}
             MJ_pram.prm_IMG_Path = photo
             GetType(Moji_090).GetMethod("Moji_090_Shown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
-            ' 一枚目は -90 度回して作る
-            If text = "TEXT" Then frm.RadioButton5.PerformClick()
+            ' 一枚目は -90 度、二枚目は 90 度回して作る
+            If text = "TEXT" Then frm.RadioButton5.PerformClick() Else frm.RadioButton11.PerformClick()
             frm.TextBox1.Text = text
             frm.NumericUpDown22.Value = 60
             frm.NumericUpDown10.Value = 150
@@ -64,12 +64,16 @@ Public Class TextOnPhotoTests
 
         Assert.True(Forms.P_082.Visible)
         Assert.Equal(2, MJ_pram.Sel_Img.Length)
+        Assert.Equal("2", Forms.P_082.IF_lbl_pct_TTL.Text)
         Assert.NotEqual(MJ_pram.Sel_Img(0).Fil_Path, MJ_pram.Sel_Img(1).Fil_Path)
         For i As Integer = 0 To 1
             Assert.Equal(MJ_pram.Sel_Img(i).Fil_Name, Forms.P_082.IF_order_GrpBox(i).Text)
             Assert.Equal(2, Forms.P_082.IF_order_btn(i).Value)
             Assert.NotNull(Forms.P_082.IF_order_pictbox(i).Image)
         Next
+        Using second As New Bitmap(Path.GetFullPath(MJ_pram.Sel_Img(1).Fil_Path))
+            Assert.True(second.Height > second.Width, second.Size.ToString())
+        End Using
         ' 一色の写真なので、濃い画素は書いた文字
         Using made As New Bitmap(Path.GetFullPath(MJ_pram.Sel_Img(0).Fil_Path))
             Assert.True(made.Height > made.Width, made.Size.ToString())
