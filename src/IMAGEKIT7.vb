@@ -1022,7 +1022,7 @@ Module IMAGEKIT7
     Public Declare Function IKOutline Lib "IK7EFFECT.DLL" ( _
     ByRef SrcHandle As IKSELECT_IMAGE, _
     ByVal SelectMode As Byte, _
-    ByVal lpPoint As IKPOINT, _
+    ByRef lpPoint As IKPOINT, _
     ByVal Points As Integer, _
     ByRef Rect As IKRECT, _
     ByVal InOut As Integer, _
