@@ -195,6 +195,7 @@ Module MJ_ExifReader
         Dim st As Stream, sr As BinaryReader = Nothing
         st = Nothing
         st = File.Open(OldImg, FileMode.Open, FileAccess.Read)
+        Try
 
         If CheckExif(st) = False Then
             st.Close()
@@ -239,6 +240,9 @@ Module MJ_ExifReader
         st.Close()
         st.Dispose()
         st = Nothing
+        Finally
+            If st IsNot Nothing Then st.Dispose() : st = Nothing
+        End Try
 
         OfsPoint = ET_P.ofsPoint + 4
         ET_P.FastIFDOfs = 0
@@ -271,6 +275,7 @@ Module MJ_ExifReader
         Catch ex As Exception
             Return False
         End Try
+        If ET_P.P Is Nothing Then Return False
 
         iceninfo = MJ_Thumb.FncGetEncoderInfo("image/jpeg")
         EnCod = System.Drawing.Imaging.Encoder.Quality
@@ -278,7 +283,7 @@ Module MJ_ExifReader
 
         If Not ThumbImg Is Nothing Then
             Dim ofsjbin As Integer = 0, sizejbin As Integer = 0
-            Dim jpgxpint As Integer = 0
+            Dim jpgxpint As Integer = -1
             For i = 0 To ET_P.P.Length - 1
                 If ET_PixelXDimension = ET_P.P(i).Tag Then : ConvertByte(ByteList, i, NewImg.Width, ET_P.ofsPoint) : End If
                 If ET_PixelYDimension = ET_P.P(i).Tag Then : ConvertByte(ByteList, i, NewImg.Height, ET_P.ofsPoint) : End If
@@ -293,6 +298,7 @@ Module MJ_ExifReader
                 End If
             Next
 
+            If ofsjbin = 0 OrElse jpgxpint < 0 Then Return False
             allsize = Convert16to10(ET_P.AppSize) + 4  '全体のファイルサイズを求める
             allsize -= (ofsjbin + 12)                   'ｻｲｽﾞから先頭から後大きい画像の先頭部分をマイナス←ofsjbinはタグからサムネイル開始方法のポイントを数えている
             ByteList.RemoveRange(ofsjbin + ET_P.ofsPoint, allsize)  '先頭部分を削除
@@ -721,6 +727,7 @@ Module MJ_ExifReader
             ExifRead.ObjExif.ExifIso = FncExif(CType(bmp, Bitmap), ET_ISOSpeedRatings, idlist)
             ExifRead.ObjExif.ExifSSpeed = FncStrNuki(FncExif(CType(bmp, Bitmap), ET_ExposureTime, idlist), "(", ")")
         Catch ex As Exception
+            If Not FST Is Nothing Then FST.Dispose() : FST = Nothing
             FST = System.IO.File.OpenRead(obj)
             Try
                 bmp = System.Drawing.Image.FromStream(FST, False, True) 'サムネイルだけ読む
@@ -737,9 +744,9 @@ Module MJ_ExifReader
                 ExifRead.ObjExif.ExifSSpeed = ""
                 Return
             End Try
-            ExifRead.ObjGaso = ExifRead.ObjWidth * ExifRead.ObjHigth * 0.0001
             ExifRead.ObjHigth = bmp.Height
             ExifRead.ObjWidth = bmp.Width
+            ExifRead.ObjGaso = ExifRead.ObjWidth * ExifRead.ObjHigth * 0.0001
 
             ExifRead.ObjExif.ExifCamera = ""
             ExifRead.ObjExif.ExifCompany = ""
