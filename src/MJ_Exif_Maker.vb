@@ -154,6 +154,10 @@ Module MJ_Exif_Maker
         st.Dispose()
         st = Nothing
         Boo = False
+      Else
+        st.Close()
+        st.Dispose()
+        st = Nothing
       End If
     End If
   End Function
