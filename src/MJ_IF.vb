@@ -699,7 +699,7 @@ Module MJ_IF
 
     Private Sub btn_ord_LST(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' 最終ページに画面切替
-        Chice_SelNo = (CInt(Frm.IF_lbl_pct_TTL.Text) - 1) * Ord_frm
+        Chice_SelNo = (CInt(Frm.IF_lbl_page_TTL.Text) - 1) * Ord_frm
         ' The page number is read back from the page-total label, so that label must hold a plain
         ' integer.
         MJ_pram.Chice_NowPage = CInt(Frm.IF_lbl_page_TTL.Text)
