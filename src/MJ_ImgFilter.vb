@@ -34,7 +34,7 @@ Module MJ_ImgFilter
                         Rsize = MaxProg
                     End If
                     stream.Seek(Rsize, System.IO.SeekOrigin.Current)
-                    Dim buffdmy(Rsize) As Byte
+                    Dim buffdmy(Rsize - 1) As Byte
                     m.AddRange(buffdmy)
                     Continue While
                 End Try
@@ -213,7 +213,7 @@ Module MJ_ImgFilter
                 BValue = RGBRange((BValue + BUpper) \ Weight)
 
                 ' Integer division truncates before the clamp in RGBRange.
-                DestBMP.SetPixel(x, y, Color.FromArgb(RValue, GValue, BValue))
+                DestBMP.SetPixel(x + Kernel.GetLength(0) \ 2 - 1, y + Kernel.GetLength(0) \ 2 - 1, Color.FromArgb(RValue, GValue, BValue))
 
             Next
         Next
@@ -290,6 +290,7 @@ Module MJ_ImgFilter
             GraphicsUnit.Pixel, ia)
         '解放
         g.Dispose()
+        ia.Dispose()
         ' The clone is only needed as the drawing source and is released once the draw is done.
         tmpimg.Dispose()
         tmpimg = Nothing
@@ -316,8 +317,8 @@ Module MJ_ImgFilter
         Dim X As Integer, Y As Integer
 
         'すべてのピクセルに対して輝度を均等化(Histgramの輝度を128付近に集中)
-        For Y = 0 To MaxY - 1
-            For X = 0 To MaxX - 1
+        For Y = 0 To MaxY
+            For X = 0 To MaxX
                 With Pixels(X, Y)
                     Pixels(X, Y) = Color.FromArgb(Expand(.R, Threshold, LFactor, UFactor),
                            Expand(.G, Threshold, LFactor, UFactor),
@@ -613,8 +614,8 @@ Module MJ_ImgFilter
         Dim i As Integer
         Dim Val_Pix As Integer
         If pixels IsNot Nothing Then
-            ' These are the last indexes, so a 640x480 array gives Val_Pix = 639 * 479 = 306081.
-            Val_Pix = UBound(pixels, 1) * UBound(pixels, 2)
+            ' One is added to each last index, so a 640x480 array gives Val_Pix = 640 * 480 = 307200.
+            Val_Pix = (UBound(pixels, 1) + 1) * (UBound(pixels, 2) + 1)
         Else
             ' Pix_size is used only when pixels is Nothing. If it is not positive as well, the
             ' levels are left unchanged.
@@ -656,7 +657,7 @@ Module MJ_ImgFilter
         Dim sabun As Double
         ' Maps level_min..level_max onto 0..255. For min 20 and max 230 this gives 255/210 ≈
         ' 1.214, so level 100 moves to 97.
-        sabun = 255 / (level_max - level_min)
+        If level_max <> level_min Then sabun = 255 / (level_max - level_min)
 
         Dim nhistL() As Integer '輝度のヒストグラム
         '下に動的な配列宣言（動的配列） つくる
@@ -714,7 +715,7 @@ Module MJ_ImgFilter
 
         ' Uses the same mapping as spreadHistogram, applied to each channel on its own. RePixcel
         ' must have the same bounds as pixel.
-        sabun = 255 / (level_max - level_min)
+        If level_max <> level_min Then sabun = 255 / (level_max - level_min)
 
         '0～255 は整数に上げてやる
         Dim x As Integer, y As Integer
@@ -960,6 +961,7 @@ Module MJ_ImgFilter
         ' Unlocks Img, after which it can be drawn again.
         bmp.EndAccess()
         bmp = Nothing
+        Return True
 
     End Function
 
@@ -1103,6 +1105,7 @@ Module MJ_ImgFilter
         temphistR = Nothing
         temphistG = Nothing
         temphistB = Nothing
+        Return True
 
     End Function
 
@@ -1731,13 +1734,13 @@ Module MJ_ImgFilter
 
             g = Graphics.FromImage(dummy)
 
-            Dim df As Single = SizeHiritsu - ImgHiritsu '小さいと外おめmalis
+            Dim df As Single = SizeHiritsu / ImgHiritsu - 1 '小さいと外おめmalis
             ' The image is drawn Fukan past both edges of one axis, so the frame shows its middle.
             If df > 0 Then
                 Fukan = Math.Abs(fH * df * 0.5)
                 g.DrawImage(img, 0, CInt(0 - Fukan), fW, CInt(fH + (Fukan * 2)))
             Else
-                Fukan = Math.Abs(fW * df * 0.5)
+                Fukan = Math.Abs(fW * (ImgHiritsu / SizeHiritsu - 1) * 0.5)
                 g.DrawImage(img, CInt(0 - Fukan), 0, CInt(fW + (Fukan * 2)), fH)
             End If
 
@@ -1750,9 +1753,9 @@ Module MJ_ImgFilter
 
             g = Graphics.FromImage(dummy)
 
-            Dim df As Single = SizeHiritsu - ImgHiritsu '小さいと外おめmalis / (倍率)
+            Dim df As Single = SizeHiritsu / ImgHiritsu - 1 '小さいと外おめmalis / (倍率)
             If df < 0 Then
-                Fukan = Math.Abs(fH * df * 0.5)
+                Fukan = Math.Abs(fH * (ImgHiritsu / SizeHiritsu - 1) * 0.5)
                 g.DrawImage(img, 0, CInt(0 - Fukan), fW, CInt(fH + (Fukan * 2)))
             Else
                 Fukan = Math.Abs(fW * df * 0.5)

@@ -56,6 +56,9 @@ Public Class P081Tests
         f = Screen_Now()
         Assert.IsType(Of P_081)(f)
         Assert.Equal(3D, f.IF_order_btn(5).Value)
+        ' 一色の写真に自動補正
+        MouseUp(f.IF_order_option(0))
+        Assert.True(MJ_pram.Sel_Img(0).auto)
         CType(f, Form).Close()
     End Sub
 End Class
