@@ -268,19 +268,23 @@ Module MJ_Public
             req.Method = "POST"
             req.ContentType = "application/x-www-form-urlencoded"
             req.ContentLength = byteData.Length
-            Dim reqStream As System.IO.Stream = req.GetRequestStream()
-            reqStream.Write(byteData, 0, byteData.Length)
-            reqStream.Close()
-            Dim res As System.Net.HttpWebResponse = _
+            Using reqStream As System.IO.Stream = req.GetRequestStream()
+                reqStream.Write(byteData, 0, byteData.Length)
+                reqStream.Close()
+            End Using
+            Using res As System.Net.HttpWebResponse = _
                 CType(req.GetResponse(), System.Net.HttpWebResponse)
-            Dim resStream As System.IO.Stream = _
-                res.GetResponseStream()
-            Dim sr As _
-                New System.IO.StreamReader(resStream, enc)
-            ReqReturnData = sr.ReadToEnd()
-            res.Close()
-            sr.Close()
-            resStream.Close()
+                Using resStream As System.IO.Stream = _
+                    res.GetResponseStream()
+                    Using sr As _
+                        New System.IO.StreamReader(resStream, enc)
+                        ReqReturnData = sr.ReadToEnd()
+                        res.Close()
+                        sr.Close()
+                        resStream.Close()
+                    End Using
+                End Using
+            End Using
             Return True
         Catch ex As Exception
             Return False
@@ -301,7 +305,7 @@ Module MJ_Public
     End Function
     ''-----正規表現-----
     Function Mach_MailAdress(ByVal str As String) As Boolean
-        Return Regex.IsMatch(str, "^(?("")(""[^""]+?""@)|(([0-9a-z]((\.(?!\.))|[-!#\$%&'\*\+/=\?\^`\{\}\|~\w])*)(?<=[0-9a-z])@))(?(\[)(\[(\d{1,3}\.){3}\d{1,3}\])|(([0-9a-z][-\w]*[0-9a-z]*\.)+[a-z0-9]{2,17}))$")
+        Return Regex.IsMatch(str, "^(?("")(""[^""]+?""@)|(([0-9a-z]((\.(?!\.))|[-!#\$%&'\*\+/=\?\^`\{\}\|~\w])*)(?<=[0-9a-z])@))(?(\[)(\[(\d{1,3}\.){3}\d{1,3}\])|(([0-9a-z][-\w]*[0-9a-z]*\.)+[a-z0-9]{2,17}))$", RegexOptions.IgnoreCase)
     End Function
 
     Public Function User_Toroku(ByVal str_URL As String, ByVal prm_mode As String, ByVal HT As Hashtable) As Boolean

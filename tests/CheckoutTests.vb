@@ -132,6 +132,7 @@ Public Class CheckoutTests
         End With
         Assert.Equal({0, 0}, {Kakunin.Price_kihon, Kakunin.Price_tesuuryo})
         Assert.Equal({"", ""}, {Kakunin.OrderName, Kakunin.OrderNameAdress})
+        Assert.True(Mach_MailAdress("Hanako@Example.com"))
         Forms.p_100.Close()
     End Sub
 
