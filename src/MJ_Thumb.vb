@@ -191,6 +191,11 @@ Module MJ_Thumb
         ' Aspect ratio rounded to two decimals before it is compared with Hiritu.
         Dim NewImageMHI As Double = Math.Round(image.Width / image.Height, 2)
         Dim NewImageHieeteru, NewImageHaba, Top, Left As Integer
+        '余白０の時は等倍する
+        If NewImageW = 0 And NewImageH = 0 Then
+            NewImageW = image.Width
+            NewImageH = image.Height
+        End If
         If NewImageMHI > 1 Then
             ZoomHiritu = True
             If Hiritu <= NewImageMHI Then
@@ -206,7 +211,7 @@ Module MJ_Thumb
                 NewImageHieeteru = Math.Round(image.Width / Hiritu)
                 '枠基準で幅を合わせる。
                 Left = Slaid + (NewImageW - NewImageHaba) \ 2       '画像のX座標の算出
-                Top = Slaid + (image.Height - NewImageHieeteru) \ 2 'Y
+                Top = Slaid + (NewImageH - NewImageHieeteru) \ 2 'Y
 
             End If
 
@@ -219,7 +224,7 @@ Module MJ_Thumb
                 NewImageHaba = image.Width
                 NewImageHieeteru = image.Width * Hiritu
                 Left = Slaid + (NewImageW - NewImageHaba) \ 2       '画像のX座標の算出
-                Top = Slaid + (image.Height - NewImageHieeteru) \ 2       '画像のY座標の算出
+                Top = Slaid + (NewImageH - NewImageHieeteru) \ 2       '画像のY座標の算出
             Else
                 NewImageHieeteru = image.Height
                 NewImageHaba = Math.Round(image.Height / Hiritu)
@@ -228,11 +233,6 @@ Module MJ_Thumb
                 Left = Slaid + (NewImageW - NewImageHaba) \ 2       '画像のX座標の算出
 
             End If
-        End If
-        '余白０の時は等倍する
-        If NewImageW = 0 And NewImageH = 0 Then
-            NewImageW = image.Width
-            NewImageH = image.Height
         End If
         Dim newImage2 As New Bitmap(NewImageW, NewImageH)
 
@@ -413,6 +413,7 @@ Module MJ_Thumb
         g.DrawImage(Img, New Rectangle(0, 0, Img.Width, Img.Height), _
           0, 0, Img.Width, Img.Height, GraphicsUnit.Pixel, ImgAtr)
         g.Dispose()
+        ImgAtr.Dispose()
         Return out
     End Function
 #End Region
