@@ -1195,11 +1195,11 @@ Public Class Moji_090
                 ' saved text keeps its place and size relative to the picture.
                 GR.TranslateTransform(Array_Str(A).Center_X * F_Scl, Array_Str(A).Center_Y * F_Scl)
                 GR.RotateTransform(Array_Str(A).Txt_RT)
-                ' Each line's font is rebuilt from its font index and scaled size, but with the
-                ' shared FS style.
+                ' Each line's font is rebuilt from its font index and scaled size, with the
+                ' style of that line's own font.
                 Dim FsA As Font = New System.Drawing.Font(MJ_pram.ffs(Array_Str(A).Idx_FntName), _
                                         Array_Str(A).Fnt_Size * F_Scl, _
-                                        FS, GraphicsUnit.Pixel)
+                                        Array_Str(A).Txt_Fnt.Style, GraphicsUnit.Pixel)
 
                 Dim aSize As Size     '' Size 構造体
                 aSize = TextRenderer.MeasureText(GR, Array_Str(A).TXT, FsA) ' 文字長
@@ -1212,6 +1212,7 @@ Public Class Moji_090
                 GR.ResetTransform()
             End If
         Next
+        GR.Dispose()
 
         Dim nm As String = My.Computer.FileSystem.GetName(MJ_pram.prm_IMG_Path)
         Dim sf_fn_o As String
