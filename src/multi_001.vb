@@ -74,7 +74,7 @@ Public Class multi_001
                         End If
 
                         If node_line.Name = "multi_price" Then
-                            MJ_pram.Multi_size(retu).tanka = CInt(node_line.InnerText) - 1
+                            MJ_pram.Multi_size(retu).tanka = CInt(node_line.InnerText)
                         End If
                         node_line = Nothing
                     Next

@@ -52,6 +52,7 @@ Public Class VarietyTests
         MJ_pram.Dragfilelist.Add(Photos(6, 600, 400))
         Forms.p_051.Button3.PerformClick()
         Assert.Equal(2, MJ_pram.Sel_Img_variety.Length)
+        Assert.Equal(60, MJ_pram.Sel_Img_variety(1).Order_tanka)
         Using sheet As Image = Image.FromFile(Path.GetFullPath(MJ_pram.Sel_Img_variety(1).Fil_Path))
             Assert.Equal(CInt(1250 * MJ_pram.Print_Margin), sheet.Width)
         End Using
