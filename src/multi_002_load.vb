@@ -208,6 +208,7 @@ Public Class multi_002_load
                     ' The print image is the sheet enlarged by Print_Margin with the sheet
                     ' centred: 1000 px at 1.05 gives 1050 px and a 25 px border on each side.
                     g_pr.DrawImage(Mimage, CSng((BlankImage.Width - asize) / 2), CSng((BlankImage.Height - asizeP) / 2), asize, asizeP)
+                    g_pr.Dispose()
 
 
                     ' QR is set again before each save: 80 for the thumbnail, 94 for the print
