@@ -65,6 +65,9 @@ Public Class p_052
                 '--- ファイルだった場合 ---
                 If Jpg_filter(Dragfilelist(i).ToString) = True Then
                     countUP(Dragfilelist(i).ToString, path_list)
+                    If frm_stop = False Then
+                        Exit Sub
+                    End If
                 End If
             ElseIf My.Computer.FileSystem.DirectoryExists(Dragfilelist(i).ToString) = True Then
                 '--- フォルダだった場合 ---
@@ -81,6 +84,9 @@ Public Class p_052
                     sv_path.Sort()
                     For y As Integer = 0 To sv_path.Count - 1
                         countUP(sv_path(y).ToString, path_list)
+                        If frm_stop = False Then
+                            Exit Sub
+                        End If
                     Next
                 End If
                 sv_path.Clear()
