@@ -1123,9 +1123,9 @@ Public Class p_100
 
             Dim Moji_retu As String = ""
 
-            Moji_retu &= """" & Kakunin.PostNo & ""","
+            Moji_retu &= """" & CsvEsc(Kakunin.PostNo) & ""","
 
-            Moji_retu &= """" & Kakunin.Pref & """,""" & Kakunin.City & """,""" & Kakunin.Town & """,""" & Kakunin.Adress & """,""" & Kakunin.Name & """,""" & Kakunin.Mail & """,""" & Kakunin.Tel & """"
+            Moji_retu &= """" & CsvEsc(Kakunin.Pref) & """,""" & CsvEsc(Kakunin.City) & """,""" & CsvEsc(Kakunin.Town) & """,""" & CsvEsc(Kakunin.Adress) & """,""" & CsvEsc(Kakunin.Name) & """,""" & CsvEsc(Kakunin.Mail) & """,""" & CsvEsc(Kakunin.Tel) & """"
 
             objStreamWriter.WriteLine(Moji_retu)
 
@@ -1152,7 +1152,7 @@ Public Class p_100
 
             Dim Moji_retu As String = ""
 
-            Moji_retu &= """" & Kakunin.Mail & """,""" & Kakunin.OrderName & """,""" & Kakunin.OrderNameAdress & """"
+            Moji_retu &= """" & CsvEsc(Kakunin.Mail) & """,""" & CsvEsc(Kakunin.OrderName) & """,""" & CsvEsc(Kakunin.OrderNameAdress) & """"
 
             objStreamWriter.WriteLine(Moji_retu)
 
@@ -1170,6 +1170,11 @@ Public Class p_100
         End If
 
 
+    End Function
+
+    Private Function CsvEsc(ByVal s As String) As String
+        If s Is Nothing Then Return ""
+        Return s.Replace("""", """""")
     End Function
 
 End Class
