@@ -202,8 +202,8 @@ Public Class s_0061_ReCheck
         OrderAdrY += sz.Height + 15
 
 
-        ' "#,#" adds thousands separators, so 12345 prints as "12,345".
-        reseeptHead = " 領収金額　" & Format(Kakunin.Price_Total, "#,#") & " 円"
+        ' "#,0" adds thousands separators, so 12345 prints as "12,345".
+        reseeptHead = " 領収金額　" & Format(Kakunin.Price_Total, "#,0") & " 円"
 
         sz = FncStrSize(g, reseeptHead, fontResTitle)
         g2.DrawString(reseeptHead, fontResTitle, Brushes.Black, CInt((Me.PictureBox1.Width - sz.Width) / 3), OrderAdrY)
@@ -212,7 +212,7 @@ Public Class s_0061_ReCheck
         If Kakunin.Price_Tax < 0 Then
             reseeptHead = "　(消費税は内税計算)"
         Else
-            reseeptHead = "　(内消費税 " & Format(Kakunin.Price_Tax, "#,#") & " 円)"
+            reseeptHead = "　(内消費税 " & Format(Kakunin.Price_Tax, "#,0") & " 円)"
         End If
 
         ' Places the tax note directly after the amount, lowered by a quarter of its height.
@@ -309,6 +309,7 @@ Public Class s_0061_ReCheck
         sf.Dispose()
         imgA.Dispose()
         imgA = Nothing
+        myStream.Dispose()
 
         '領収書イメージ生成終了'
 
