@@ -109,12 +109,14 @@ Public Class s_007_UpLoad
         TH_hozon_ImageNonDespose(_pict, SizePath & "/DCIM/Adress.jpg")
 
         ' Any failure here, including a missing receipt image, is swallowed, and the job file
-        ' below is still written.
+        ' below is still written, without the receipt job.
+        Dim resSaved As Boolean = False
         Try
 
             _pict = Kakunin.Order_Res_PCT
 
             Kakunin.Order_Res_PCT.Save(SizePath & "/DCIM/Reseept.jpg", Imaging.ImageFormat.Jpeg)
+            resSaved = True
 
             _pict = Nothing
 
@@ -147,12 +149,14 @@ Public Class s_007_UpLoad
                 "<IMG SRC = ""../DCIM/Adress.jpg"">" & vbCrLf
 
 
-        strtmp += "[JOB]" & vbCrLf & _
-                "PRT PID = 002" & vbCrLf & _
-                "PRT TYP = STD" & vbCrLf & _
-                strnorescopy & vbCrLf & _
-                "IMG FMT = EXIF2 -J" & vbCrLf & _
-                "<IMG SRC = ""../DCIM/Reseept.jpg"">" & vbCrLf
+        If resSaved Then
+            strtmp += "[JOB]" & vbCrLf & _
+                    "PRT PID = 002" & vbCrLf & _
+                    "PRT TYP = STD" & vbCrLf & _
+                    strnorescopy & vbCrLf & _
+                    "IMG FMT = EXIF2 -J" & vbCrLf & _
+                    "<IMG SRC = ""../DCIM/Reseept.jpg"">" & vbCrLf
+        End If
 
 
         My.Computer.FileSystem.WriteAllText(SizePath + "/MISC/AUTPRINT.MRK", strtmp, False, System.Text.Encoding.GetEncoding("shift_jis"))
@@ -251,6 +255,12 @@ Public Class s_007_UpLoad
             End If
 
         Next
+        If GoFlg = False Then
+            Me.Close()
+            Me.Finalize()
+            start.Close()
+            Exit Sub
+        End If
 
         '※バリエーション内容をコンボ名ごとにまとめ
         If Sel_Img_variety Is Nothing = False Then
@@ -418,6 +428,7 @@ Public Class s_007_UpLoad
                 ' RootPath & "0001.cri" is the same file as temp_order_fld/FldName0001.cri used by
                 ' the FTP loop, because RootPath is temp_order_fld/FldName.
                 Dim shouFN As String = RootPath & Format(cri_no + 1, "0000") & ".cri"
+                uploadDa = False
                 For h As Integer = 0 To 1
                     Dim uploadURL As String
                     uploadURL = httpUpLoadURL + "/fileup.php"
@@ -506,7 +517,7 @@ Public Class s_007_UpLoad
 
             prm_Data_soshin = 0
             ' Up to three posts, waiting 1, 2 and 3 s after failed requests. prm_Data_soshin
-            ' becomes 0 on OK, 2 when all requests failed, 3 on DBNG and 4 on NG, judged from the
+            ' becomes 0 on OK, 2 when no request got OK, 3 on DBNG and 4 on NG, judged from the
             ' last reply.
             For t As Integer = 0 To 2
                 If Web_conect("http://order.example/onlin/user/user_start.php?mode=gazoupin", ht, strH) = False Then
@@ -515,6 +526,7 @@ Public Class s_007_UpLoad
                         prm_Data_soshin = 2
                     End If
                 Else
+                    prm_Data_soshin = 2
                     If strH.Replace(vbLf, "").Replace(vbCr, "") = "OK" Then
                         prm_Data_soshin = 0
                         Exit For
@@ -522,10 +534,10 @@ Public Class s_007_UpLoad
                 End If
 
             Next t
-            If strH = "DBNG" Then
+            If strH.Replace(vbLf, "").Replace(vbCr, "") = "DBNG" Then
                 prm_Data_soshin = 3
             End If
-            If strH = "NG" Then
+            If strH.Replace(vbLf, "").Replace(vbCr, "") = "NG" Then
                 prm_Data_soshin = 4
             End If
 
@@ -708,6 +720,7 @@ Public Class s_007_UpLoad
                             TH_hozon(CType(dscaol, System.Drawing.Bitmap), SizePath & DCIM & workpath)
                         End If
                     End If
+                    If ChangeImg Is Nothing = False Then ChangeImg.Dispose()
 
                 Else
 
