@@ -271,7 +271,7 @@ Public Class s_009_errForm
         Application.DoEvents()
     End Sub
     Private Function pinging(ByVal add As String) As Boolean
-        Dim p As New System.Net.NetworkInformation.Ping
+        Using p As New System.Net.NetworkInformation.Ping
 
         'ローカルでの対象名（www.~）
         Dim s As String = add
@@ -290,6 +290,7 @@ Public Class s_009_errForm
         Else
             Return False
         End If
+        End Using
 
     End Function
 
