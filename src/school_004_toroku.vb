@@ -250,9 +250,14 @@ Public Class school_004_toroku
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim Nod As System.Xml.XmlNode
         ' This rejects an empty entry and anything but ASCII digits. Digits beyond the Integer
-        ' range still pass here and make CInt throw.
+        ' range are rejected by the check that follows.
         If Regex.IsMatch(TextBox1.Text, "^[0-9]+$") = False Then
             MsgBox("数値は半角数字のみ入力可能です")
+            Exit Sub
+        End If
+        Dim chk As Integer
+        If Not Integer.TryParse(TextBox1.Text, chk) Then
+            MsgBox("数値が大きすぎます")
             Exit Sub
         End If
 

@@ -126,6 +126,11 @@ Public Class SchoolTests
         f.TextBox1.Text = "10"
         OnDialog(Sub(d) Press(d, "Yes"))
         f.Button2.PerformClick()
+        ' Integer に収まらない番号は断られる
+        f.TextBox1.Text = "99999999999"
+        OnDialog(Sub(d) Press(d, "OK"))
+        f.Button2.PerformClick()
+        Assert.Null(failed)
         Register(f, 2)
         Assert.Equal({"1", "2", "3", "10", "11"}, f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
         f.ListView1.Items(1).Selected = True
