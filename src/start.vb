@@ -196,6 +196,7 @@ Public Class start
         data_url.Add("shop", 17)
         Dim sr As String = post_conect("", "top", data_url)
         Dim file_down_flg As Boolean = False
+        Dim new_ver As New Collections.Generic.Dictionary(Of String, String)
         If sr <> "" Then
             ' The "top" reply is a list of key=value pairs joined by "&". Only the text between
             ' the first and second "=" is used as the value, and each pair must contain "=".
@@ -244,7 +245,7 @@ Public Class start
                 If sstr(0) = "size" Then
                     ' A file is fetched again when the server's version string differs from the
                     ' one saved in My.Settings, or when the local file is gone. The new version
-                    ' string is recorded right away and saved after the loop.
+                    ' string is recorded only after its file has been written.
                     If My.Settings.size = Trim(sstr(1)) AndAlso _
                     IO.File.Exists(setting_fld_root & "size.dat") Then
                     Else
@@ -253,7 +254,7 @@ Public Class start
                         ' below asks for just those. Hashtable.Add throws if the reply repeats a
                         ' key such as "size".
                         data_url.Add("size", "size")
-                        My.Settings.size = Trim(sstr(1))
+                        new_ver("size") = Trim(sstr(1))
                     End If
                 End If
 
@@ -263,7 +264,7 @@ Public Class start
                     Else
                         file_down_flg = True
                         data_url.Add("soryo", "soryo")
-                        My.Settings.soryo = Trim(sstr(1))
+                        new_ver("soryo") = Trim(sstr(1))
                     End If
                 End If
 
@@ -273,7 +274,7 @@ Public Class start
                     Else
                         file_down_flg = True
                         data_url.Add("siharai", "siharai")
-                        My.Settings.siharai = Trim(sstr(1))
+                        new_ver("siharai") = Trim(sstr(1))
                     End If
                 End If
 
@@ -283,14 +284,14 @@ Public Class start
                     Else
                         file_down_flg = True
                         data_url.Add("data", "data")
-                        My.Settings.data = Trim(sstr(1))
+                        new_ver("data") = Trim(sstr(1))
                     End If
                 End If
 
 
             Next
-            ' Version strings changed in the loop are persisted here, before the files themselves
-            ' are fetched.
+            ' Settings are saved here; new version strings are kept aside until their files
+            ' are written.
             My.Settings.Save()
         End If
 
@@ -310,12 +311,16 @@ Public Class start
                     Dim nm_str As String = setting_fld_root & Trim(sstr(0)) & ".dat"
                     Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding("utf-8")
                     System.IO.File.WriteAllText(nm_str, sstr(1), enc)
+                    If new_ver.ContainsKey(Trim(sstr(0))) Then
+                        My.Settings(Trim(sstr(0))) = new_ver(Trim(sstr(0)))
+                    End If
                     ' The flag clears as soon as any one recognised file is written. Startup
                     ' therefore goes on even if only some of the requested files came back, and
                     ' the others are read from whatever is already on disk.
                     file_down_flg = False
                 End If
             Next
+            My.Settings.Save()
 
         End If
 
@@ -864,8 +869,8 @@ Public Class start
         data_url.Add("id", acces_no)
         Dim sr As String = post_conect(sub_url, "logon=1", data_url)
 
-        ' Only the exact reply "err" is treated as a connection failure.
-        If sr = "err" Then
+        ' The exact reply "err" or an empty reply is treated as a connection failure.
+        If sr = "err" OrElse sr = "" Then
             MsgBox("サーバーに接続できません")
             Me.Close()
         Else
