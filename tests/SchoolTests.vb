@@ -23,6 +23,8 @@ Public Class SchoolTests
                                 ' 次の刻みまで待ち、表示処理が終わってから操作する
                                 If d IsNot seen Then seen = d : Exit Sub
                                 tm.Stop()
+                                ' 保留中の Shown を先に走らせる
+                                Application.DoEvents()
                                 Try
                                     act(d)
                                 Catch ex As Exception
