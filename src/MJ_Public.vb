@@ -270,7 +270,6 @@ Module MJ_Public
             req.ContentLength = byteData.Length
             Using reqStream As System.IO.Stream = req.GetRequestStream()
                 reqStream.Write(byteData, 0, byteData.Length)
-                reqStream.Close()
             End Using
             Using res As System.Net.HttpWebResponse = _
                 CType(req.GetResponse(), System.Net.HttpWebResponse)
@@ -279,9 +278,6 @@ Module MJ_Public
                     Using sr As _
                         New System.IO.StreamReader(resStream, enc)
                         ReqReturnData = sr.ReadToEnd()
-                        res.Close()
-                        sr.Close()
-                        resStream.Close()
                     End Using
                 End Using
             End Using
