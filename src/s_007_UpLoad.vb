@@ -534,10 +534,11 @@ Public Class s_007_UpLoad
                 End If
 
             Next t
-            If strH.Replace(vbLf, "").Replace(vbCr, "") = "DBNG" Then
+            strH = strH.Replace(vbLf, "").Replace(vbCr, "")
+            If strH = "DBNG" Then
                 prm_Data_soshin = 3
             End If
-            If strH.Replace(vbLf, "").Replace(vbCr, "") = "NG" Then
+            If strH = "NG" Then
                 prm_Data_soshin = 4
             End If
 
