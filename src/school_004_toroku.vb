@@ -255,8 +255,8 @@ Public Class school_004_toroku
             MsgBox("数値は半角数字のみ入力可能です")
             Exit Sub
         End If
-        Dim chk As Integer
-        If Not Integer.TryParse(TextBox1.Text, chk) Then
+        Dim startNo As Integer
+        If Not Integer.TryParse(TextBox1.Text, startNo) Then
             MsgBox("数値が大きすぎます")
             Exit Sub
         End If
@@ -267,7 +267,7 @@ Public Class school_004_toroku
         End If
         Nod = Doc.SelectSingleNode("//List_counter")
         ' The new value is not saved here. It is written when ListImg_On or FormClosing saves Doc.
-        Nod.InnerText = CInt(TextBox1.Text)
+        Nod.InnerText = startNo
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
