@@ -295,6 +295,10 @@ Module MJ_Public
         Return strSize
 
     End Function
+    ''' <summary>A field value for a quoted CSV field: Nothing gives "", and each " is doubled.</summary>
+    Function CsvEsc(ByVal value As Object) As String
+        Return Convert.ToString(value).Replace("""", """""")
+    End Function
     ''----正規表現-------
     Function Mach_suji(ByVal str As String) As Boolean
         Return Regex.IsMatch(str, "^[0-9]+$")

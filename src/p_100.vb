@@ -1172,9 +1172,4 @@ Public Class p_100
 
     End Function
 
-    Private Function CsvEsc(ByVal s As String) As String
-        If s Is Nothing Then Return ""
-        Return s.Replace("""", """""")
-    End Function
-
 End Class

@@ -61,14 +61,14 @@ Public Class p_102
                 Using myWriter As New System.IO.StreamWriter(myOrnerFrm.CustomerRoot, False, System.Text.Encoding.UTF8)
                     For i As Integer = 0 To myRowsCount - 1
                         Dim wariver As String = ""
-                        wariver += """" & Convert.ToString(Me.DataGridView1.Rows(i).Cells(4).Value).Replace("""", """""") & """" & ","
-                        wariver += """" & Convert.ToString(Me.DataGridView1.Rows(i).Cells(5).Value).Replace("""", """""") & """" & ","
-                        wariver += """" & Convert.ToString(Me.DataGridView1.Rows(i).Cells(6).Value).Replace("""", """""") & """" & ","
-                        wariver += """" & Convert.ToString(Me.DataGridView1.Rows(i).Cells(7).Value).Replace("""", """""") & """" & ","
-                        wariver += """" & Convert.ToString(Me.DataGridView1.Rows(i).Cells(8).Value).Replace("""", """""") & """" & ","
-                        wariver += """" & Convert.ToString(Me.DataGridView1.Rows(i).Cells(1).Value).Replace("""", """""") & """" & ","
-                        wariver += """" & Convert.ToString(Me.DataGridView1.Rows(i).Cells(2).Value).Replace("""", """""") & """" & ","
-                        wariver += """" & Convert.ToString(Me.DataGridView1.Rows(i).Cells(3).Value).Replace("""", """""") & """"
+                        wariver += """" & CsvEsc(Me.DataGridView1.Rows(i).Cells(4).Value) & """" & ","
+                        wariver += """" & CsvEsc(Me.DataGridView1.Rows(i).Cells(5).Value) & """" & ","
+                        wariver += """" & CsvEsc(Me.DataGridView1.Rows(i).Cells(6).Value) & """" & ","
+                        wariver += """" & CsvEsc(Me.DataGridView1.Rows(i).Cells(7).Value) & """" & ","
+                        wariver += """" & CsvEsc(Me.DataGridView1.Rows(i).Cells(8).Value) & """" & ","
+                        wariver += """" & CsvEsc(Me.DataGridView1.Rows(i).Cells(1).Value) & """" & ","
+                        wariver += """" & CsvEsc(Me.DataGridView1.Rows(i).Cells(2).Value) & """" & ","
+                        wariver += """" & CsvEsc(Me.DataGridView1.Rows(i).Cells(3).Value) & """"
                         myWriter.WriteLine(wariver)
                     Next
                     myWriter.Close()
@@ -80,9 +80,9 @@ Public Class p_102
                 Using myWriter As New System.IO.StreamWriter(myOrnerFrm.OrdererRoot, False, System.Text.Encoding.UTF8)
                     For i As Integer = 0 To myRowsCount - 1
                         Dim wariver As String = ""
-                        wariver += """" & Convert.ToString(Me.DataGridView1.Rows(i).Cells(1).Value).Replace("""", """""") & """" & ","
-                        wariver += """" & Convert.ToString(Me.DataGridView1.Rows(i).Cells(2).Value).Replace("""", """""") & """" & ","
-                        wariver += """" & Convert.ToString(Me.DataGridView1.Rows(i).Cells(3).Value).Replace("""", """""") & """"
+                        wariver += """" & CsvEsc(Me.DataGridView1.Rows(i).Cells(1).Value) & """" & ","
+                        wariver += """" & CsvEsc(Me.DataGridView1.Rows(i).Cells(2).Value) & """" & ","
+                        wariver += """" & CsvEsc(Me.DataGridView1.Rows(i).Cells(3).Value) & """"
                         myWriter.WriteLine(wariver)
                     Next
                     myWriter.Close()
