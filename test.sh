@@ -13,7 +13,9 @@ runner="$out/runner/xunit.console.$$.exe"
 mv "$out/runner/xunit.console.exe" "$runner"
 mv "$out/runner/xunit.console.exe.config" "$runner.config"
 cd tests/bin/Debug/net48
-export MONO_IOMAP=all XDG_DATA_HOME="$out/home" XDG_CONFIG_HOME="$out/home"
+# HOME too: Mono keeps the file dialog's last folder and names in ~/.mono, and those of an
+# earlier run change what the tests' file dialogs open.
+export MONO_IOMAP=all XDG_DATA_HOME="$out/home" XDG_CONFIG_HOME="$out/home" HOME="$out/home"
 cmd=(mono "$runner" PrintOrderPro.Tests.dll -noshadow -xml "$out/results.xml" "$@")
 if [ -z "${DISPLAY:-}" ]; then
   xvfb-run -a -s "-screen 0 1280x1024x24" "${cmd[@]}"
