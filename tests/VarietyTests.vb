@@ -63,6 +63,20 @@ Public Class VarietyTests
         Forms.V_001_Form.NumericUpDown10.Value = 3
         Raise(Forms.V_001_Form.NumericUpDown10, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
         Assert.Equal(3, MJ_pram.Sel_Img_variety(1).Order_cnt)
+        ' LAST on the first sheet, answered OK, copies its count to the second and shows it there
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                   If f.GetType().Name = "MessageBoxForm" Then
+                                       t.Stop()
+                                       f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Raise(Forms.V_001_Form.Button2, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.Equal(1, MJ_pram.Sel_Img_variety(1).Order_cnt)
+        Assert.Equal(1D, Forms.V_001_Form.NumericUpDown10.Value)
         Forms.V_001_Form.Close()
         Forms.multi_001.Close()
     End Sub
