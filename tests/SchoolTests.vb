@@ -13,14 +13,16 @@ Public Class SchoolTests
         End Get
     End Property
 
-    ''' <summary>Runs act on the modal dialog as soon as it shows (it blocks the caller); keeps what it throws.</summary>
+    ''' <summary>Runs act on the modal dialog opened next as soon as it shows (it blocks the caller); keeps what it throws.</summary>
     Private Sub OnDialog(ByVal act As Action(Of Form))
         Dim tm As New Timer With {.Interval = 100}
         Dim seen As Form = Nothing
+        ' いま開いているダイアログ（文字入れ中の Moji_090 など）には動かない
+        Dim before As Form() = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToArray()
         AddHandler tm.Tick, Sub()
                                 ' 表示中のフォームの Load／Shown（その中の DoEvents）からは動かない
                                 If New StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name = "SetVisibleCore") Then Exit Sub
-                                Dim d As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                Dim d As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not before.Contains(x))
                                 If d Is Nothing Then Exit Sub
                                 ' 次の刻みまで待ち、表示処理が終わってから操作する
                                 If d IsNot seen Then seen = d : Exit Sub
