@@ -41,8 +41,7 @@ Public Class OrderDialogTests
         Dim tm As New Timer With {.Interval = 100}
         Dim seen As Form = Nothing
         AddHandler tm.Tick, Sub()
-                                ' 表示中のフォームの Load／Shown（その中の DoEvents）からは動かない
-                                If New StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name = "SetVisibleCore") Then Exit Sub
+                                If InsideFormShow() Then Exit Sub
                                 Dim d As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
                                 If d Is Nothing Then Exit Sub
                                 ' 次の刻みまで待ち、表示処理が終わってから操作する

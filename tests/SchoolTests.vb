@@ -20,8 +20,7 @@ Public Class SchoolTests
         ' いま開いているダイアログ（文字入れ中の Moji_090 など）には動かない
         Dim before As Form() = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToArray()
         AddHandler tm.Tick, Sub()
-                                ' 表示中のフォームの Load／Shown（その中の DoEvents）からは動かない
-                                If New StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name = "SetVisibleCore") Then Exit Sub
+                                If InsideFormShow() Then Exit Sub
                                 Dim d As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not before.Contains(x))
                                 If d Is Nothing Then Exit Sub
                                 ' 次の刻みまで待ち、表示処理が終わってから操作する

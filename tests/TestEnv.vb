@@ -48,6 +48,14 @@ Friend Module TestEnv
         Return server
     End Function
 
+    ''' <summary>
+    ''' Whether this runs inside a form's Load or Shown (a DoEvents there), where a dialog is not yet
+    ''' ready for a test to act on it.
+    ''' </summary>
+    Friend Function InsideFormShow() As Boolean
+        Return New StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name = "SetVisibleCore")
+    End Function
+
     ''' <summary>Runs the start form as the program does, up to the screen after it.</summary>
     Friend Sub StartProgram()
         Ready()
